@@ -1,0 +1,4 @@
+Partial Class LORMETRO
+    Inherits System.Windows.Forms.Form
+
+End Class

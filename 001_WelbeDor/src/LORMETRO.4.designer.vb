@@ -1,0 +1,5 @@
+Partial Class LORMETRO
+    Inherits System.Windows.Forms.Form
+
+
+End Class

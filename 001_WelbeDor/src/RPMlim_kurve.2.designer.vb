@@ -1,0 +1,52 @@
+Partial Class RPMlim_kurve
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents zg1 As ZedGraph.ZedGraphControl
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown_EM2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_EM1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_EM2 As System.Windows.Forms.Label
+    Friend WithEvents Label_EM1 As System.Windows.Forms.Label
+    Friend WithEvents zg2 As ZedGraph.ZedGraphControl
+    Friend WithEvents NumericUpDown13 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown14 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_EM1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EM2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EM5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EM10 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label_EM3 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_EM3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents NumericUpDown_PVM3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PVM3 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_PVM1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PVM1 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_PVM10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PVM5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PVM2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PVM1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents Label_PM1 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_PM10 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_PM1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RadioButton_PM5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PM2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PM1 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_PM3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PM3 As System.Windows.Forms.Label
+    Friend WithEvents Label_PE1 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class RPMlim_kurve
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton_PE10 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_PE1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents RadioButton_PE5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PE2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_PE1 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_PE3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_PE3 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown28 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown29 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown30 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown9 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_EE1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_EE2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_EE3 As System.Windows.Forms.Label
+    Friend WithEvents Label_EE2 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_EE3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_EE1 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_EE1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EE10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EE2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_EE5 As System.Windows.Forms.RadioButton
+    Friend WithEvents NumericUpDown_ES1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_ES2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_ES3 As System.Windows.Forms.Label
+    Friend WithEvents Label_ES2 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown_ES3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_ES1 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton_ES1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_ES10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_ES2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_ES5 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label_PS1 As System.Windows.Forms.Label
+End Class
