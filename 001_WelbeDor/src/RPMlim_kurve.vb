@@ -622,12 +622,6 @@ Partial Public Class RPMlim_kurve
     Private Pru As Integer
     Private Pm As Integer
 
-    Private P04 As Integer
-    Private P08 As Integer
-    Private P16 As Integer
-    Private P24 As Integer
-    Private P32 As Integer
-    Private PZA As Integer
 
 
     Private Color_Linien As Colour

@@ -9,8 +9,8 @@ Partial Public Class Trace_LORMETRO
     Friend WithEvents NumericUpDown4 As NumericUpDown
     Friend WithEvents NumericUpDown5 As NumericUpDown
     Friend WithEvents NumericUpDown6 As NumericUpDown
-    Friend WithEvents Label9 As Label
-    Friend WithEvents Label11 As Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
 
     Dim isDragPoint1 As Boolean
     Dim isDragPoint2 As Boolean
