@@ -1,5 +1,8 @@
 Imports WelbeDor.My
 
+' The stand-in device and the forms' default instances are shared: one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class StartTests
 
     <Fact>
