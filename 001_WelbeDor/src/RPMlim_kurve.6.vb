@@ -41,7 +41,8 @@ Partial Public Class RPMlim_kurve
         My.Settings.RPMlim_kurve_NUD_4 = NumericUpDown4.Value
 
         My.Settings.RPMlim_kurve_kontext_cursor = kontext_menu_standard_checked
-        My.Settings.RPMlim_kurve_kontext_track = kontext_menu_track_checked
+        My.Settings.RPMlim_kurve_kontext_track = kontext_menu_track_free_cursor_checked
+        My.Settings.RPMlim_kurve_kontext_track_ap = kontext_menu_track_ap_cursor_checked
 
 
         My.Settings.RPMlim_kurve_NUD_EM1 = NumericUpDown_EM1.Value

@@ -111,7 +111,7 @@ Partial Public Class RPMlim_kurve
         myCurve.Symbol.IsVisible = False
         If CheckBox9.Checked = False Then
             myCurve.Line.Fill = New Fill(Color.White)
-            myCurve.Line.Fill.Bound = FillBound.NextCurve
+            myCurve.Line.Fill.Bound(FillBound.NextCurve)
         End If
 
         myCurve = myPane_AP.AddCurve("", IProfilMot_Poly_ZG(0), Color.FromArgb(75, 0, 255, 0), SymbolType.XCross)
@@ -128,13 +128,13 @@ Partial Public Class RPMlim_kurve
         myCurve.Line.Width = 0
         myCurve.Symbol.IsVisible = False
         myCurve.Line.Fill = New Fill(Color.FromArgb(AlphaWert_Flächen, Color.White))
-        myCurve.Line.Fill.Bound = FillBound.NextCurve
+        myCurve.Line.Fill.Bound(FillBound.NextCurve)
 
         myCurve = myPane_AP.AddCurve("", UserMax_und_IProfilGen_Poly_ZG_i(0), Color.Transparent, SymbolType.XCross) ' für ifill
         myCurve.Line.Width = 0
         myCurve.Symbol.IsVisible = False
         myCurve.Line.Fill = New Fill(Color.FromArgb(AlphaWert_Flächen, Color.White))
-        myCurve.Line.Fill.Bound = FillBound.NextCurve
+        myCurve.Line.Fill.Bound(FillBound.NextCurve)
 
         myCurve = myPane_AP.AddCurve("", HwMax_Poly_ZG(0), Color.FromArgb(75, 0, 255, 0), SymbolType.XCross)
         myCurve.Line.Width = 2
@@ -150,7 +150,7 @@ Partial Public Class RPMlim_kurve
         Else
             myCurve.Line.Fill = New Fill(Brushes.Transparent)
         End If
-        myCurve.Line.Fill.Bound = FillBound.NextCurve
+        myCurve.Line.Fill.Bound(FillBound.NextCurve)
         If (is_menu = 1 And CheckBox9.Checked = False) Or (CheckBox6.Checked = False And CheckBox7.Checked = False) Then
             myPane_AP.Chart.Fill = New Fill(Brushes.Transparent)
         End If

@@ -15,7 +15,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
         Public Property ComboBox1_SelectedIndex() As Integer
             Get
                 Return CType(Me("ComboBox1_SelectedIndex"),Integer)
@@ -99,7 +99,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_Checkbox6() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_Checkbox6"),Boolean)
@@ -123,7 +123,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("30")>  _
         Public Property RPMlim_kurve_NUD_13() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_13"),Decimal)
@@ -135,7 +135,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("30")>  _
         Public Property RPMlim_kurve_NUD_14() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_14"),Decimal)
@@ -171,7 +171,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_EE1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EE1"),Decimal)
@@ -183,7 +183,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("85")>  _
         Public Property RPMlim_kurve_NUD_EE2() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EE2"),Decimal)
@@ -195,7 +195,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("95")>  _
         Public Property RPMlim_kurve_NUD_EE3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EE3"),Decimal)
@@ -207,7 +207,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_EM1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EM1"),Decimal)
@@ -219,7 +219,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_EM2() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EM2"),Decimal)
@@ -231,7 +231,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("90")>  _
         Public Property RPMlim_kurve_NUD_EM3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_EM3"),Decimal)
@@ -243,7 +243,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_ES1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_ES1"),Decimal)
@@ -255,7 +255,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_ES2() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_ES2"),Decimal)
@@ -267,7 +267,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("85")>  _
         Public Property RPMlim_kurve_NUD_ES3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_ES3"),Decimal)
@@ -279,7 +279,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PE1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PE1"),Decimal)
@@ -291,7 +291,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PE3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PE3"),Decimal)
@@ -303,7 +303,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PM1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PM1"),Decimal)
@@ -315,7 +315,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PM3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PM3"),Decimal)
@@ -327,7 +327,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PS1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PS1"),Decimal)
@@ -339,7 +339,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PS3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PS3"),Decimal)
@@ -351,7 +351,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PVE1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVE1"),Decimal)
@@ -363,7 +363,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PVE3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVE3"),Decimal)
@@ -375,7 +375,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PVM1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVM1"),Decimal)
@@ -387,7 +387,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PVM3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVM3"),Decimal)
@@ -399,7 +399,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property RPMlim_kurve_NUD_PVS1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVS1"),Decimal)
@@ -411,7 +411,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
         Public Property RPMlim_kurve_NUD_PVS3() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVS3"),Decimal)
@@ -435,7 +435,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_EE10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_EE10"),Boolean)
@@ -483,7 +483,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_EM10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_EM10"),Boolean)
@@ -531,7 +531,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_ES10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_ES10"),Boolean)
@@ -579,7 +579,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PE10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PE10"),Boolean)
@@ -627,7 +627,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PM10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PM10"),Boolean)
@@ -675,7 +675,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PS10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PS10"),Boolean)
@@ -723,7 +723,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PVE10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PVE10"),Boolean)
@@ -771,7 +771,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PVM10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PVM10"),Boolean)
@@ -819,7 +819,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property RPMlim_kurve_RB_PVS10() As Boolean
             Get
                 Return CType(Me("RPMlim_kurve_RB_PVS10"),Boolean)
@@ -874,6 +874,18 @@ Namespace My
             End Get
             Set
                 Me("RPMlim_kurve_kontext_track") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property RPMlim_kurve_kontext_track_ap() As Boolean
+            Get
+                Return CType(Me("RPMlim_kurve_kontext_track_ap"),Boolean)
+            End Get
+            Set
+                Me("RPMlim_kurve_kontext_track_ap") = value
             End Set
         End Property
 
