@@ -153,3 +153,68 @@ Public Class DeviceTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The main window's connection: started as the program starts (Form1 opens LORMETRO).
+''' </summary>
+Public Class MainWindowDeviceTests
+    Implements IDisposable
+
+    Public Sub New()
+        standin_reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WelbeDor.My.MyProject.Forms.LORMETRO.Close()
+        standin_reset()
+    End Sub
+
+    Private Shared Function Starten() As WelbeDor.LORMETRO
+        WelbeDor.My.MyProject.Forms.Form1.Show()
+        Application.DoEvents()
+        Return WelbeDor.My.MyProject.Forms.LORMETRO
+    End Function
+
+    <Fact>
+    Public Sub Start_shows_the_device_connected_with_its_firmware_version()
+        Dim Haupt = Starten()
+        Assert.Equal(Drawing.Color.Lime, Haupt.PictureBox1.BackColor)
+        Assert.Contains("8.80", Haupt.Label2.Text)
+        Assert.Equal(880, Haupt.Version)
+        Assert.Equal(CByte(&H20), Haupt.MStatus(Haupt.Zone).Projekt)
+        Assert.Equal("SLRi", Haupt.MStatus(Haupt.Zone).Type)
+        Assert.Equal(12345, Haupt.SN_org)
+        Assert.False(Haupt.PW_DA)
+        Assert.Equal(CByte(0), WelbeDor.My.MyProject.Forms.Control.S_K_Option)
+    End Sub
+
+    <Fact>
+    Public Sub Start_without_device_says_so()
+        standin_set_present(0)
+        Dim Haupt As WelbeDor.LORMETRO
+        Using boxes As New MsgBoxes(DialogResult.OK)
+            Haupt = Starten()
+            Assert.Single(boxes.Texts)
+            Assert.Contains(WelbeDor.My.Resources.Resource1.KeineUSBVerbindungzum, boxes.Texts(0))
+        End Using
+        Assert.Equal(Drawing.Color.Red, Haupt.PictureBox1.BackColor)
+        Assert.False(Haupt.LORMETRO_Online)
+    End Sub
+
+    <Fact>
+    Public Sub Start_reads_a_set_password_and_the_option_bits()
+        Dim Dll As New LORMETRO_DLL
+        Dll.OpenUSB()
+        Dim TX(256) As Byte
+        Dim RX(256) As Byte
+        TX(11) = Asc("x")
+        Dll.Password_ändern(TX, RX)
+        standin_set_options(5, 1)
+        Dim Haupt = Starten()
+        Assert.True(Haupt.PW_DA)
+        Assert.False(Haupt.PW_richtig)
+        Assert.Equal(CByte(5), WelbeDor.My.MyProject.Forms.Control.S_K_Option)
+        Assert.Equal(CByte(1), WelbeDor.My.MyProject.Forms.Control.S_K_Option2)
+    End Sub
+
+End Class
