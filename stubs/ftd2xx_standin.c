@@ -4,7 +4,7 @@
  * both, so that LORMETROCom.dll (002_LORMETROCom/src/LORMETRO_DLL.vb) can be run and tested under
  * Mono. LORMETROCom.dll.config maps "FTD2XX.DLL" to this .so; LORMETROCom.vbproj builds it with gcc.
  *
- * Contract (see also /work/tools/DEVICE_CONTRACT.md):
+ * Contract:
  * - Handles are 4 bytes; FT_GetQueueStatus writes ONE byte (queue length, at most 255); FT_Read
  *   reads nothing for n <= 0, never more than n, and returns 0 with fewer bytes when the queue runs
  *   dry (a timeout); FT_SetTimeouts and the other setters return 0.
