@@ -270,13 +270,13 @@ Partial Public Class RPMlim_kurve
 
     ''' <summary>
     ''' Farbe eines Punkts: Bänder zwischen Untergrenze und Obergrenze auf Farben2(0/1..100) wie die
-    ''' Farbskala, darunter Farben2(0), Werte über 100 (ausserhalb, Marken) Farben2(101..103).
+    ''' Farbskala; darunter und ausserhalb Farben2(101), Marken Farben2(102, 103).
     ''' </summary>
     Private Function Farbindex(ByVal Wert As Integer) As Integer
         If Wert < 0 Then Return 101
         If Wert > 103 Then Return 103
         If Wert > 100 Then Return Wert
-        If Wert < Untergrenze Then Return 0
+        If Wert < Untergrenze Then Return 101
         If Wert > Obergrenze Then Return 100
         If Untergrenze = 0 Then Return CInt(F_Map(Wert, Untergrenze, Obergrenze, 0, 100))
         Return CInt(F_Map(Wert, Untergrenze, Obergrenze, 1, 100))

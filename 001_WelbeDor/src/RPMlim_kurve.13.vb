@@ -13,6 +13,8 @@ Partial Public Class RPMlim_kurve
             Me.WindowState = My.Settings.RPMlim_kurve_state
         End If
 
+        ' Pixel je Rechenpunkt (Körnung)
+        ComboBox1.Items.AddRange(New Object() {"1", "2", "3", "4"})
         ComboBox1.SelectedIndex = My.Settings.ComboBox1_SelectedIndex
         CheckBox6.Checked = My.Settings.RPMlim_kurve_Checkbox6
         CheckBox7.Checked = My.Settings.RPMlim_kurve_Checkbox7
@@ -128,14 +130,14 @@ Partial Public Class RPMlim_kurve
         Kurven_füllen()
         SetSize()
         zg1.AxisChange()
-        zg2.AxisChange()
+        myPane_AP2.AxisChange()
 
         For Each nud As NumericUpDown In Alle_NUD(Me)
             AddHandler nud.MouseWheel, AddressOf ScrollHandlerFunction
         Next
 
         RPMlim_kurve_geladen = True
-        Start_Calc_Picture = True
+        Bild_neu()
         trd2 = New System.Threading.Thread(AddressOf ThreadTask2)
         trd2.IsBackground = True
         trd2.Start()
@@ -246,7 +248,7 @@ Partial Public Class RPMlim_kurve
         Set_Zedgraph_Polygons()
         Kurven_füllen()
         zg1.Invalidate()
-        zg2.AxisChange()
+        myPane_AP2.AxisChange()
         zg2.Invalidate()
     End Sub
 
@@ -260,13 +262,13 @@ Partial Public Class RPMlim_kurve
         If RPMlim_kurve_geladen = False Then Exit Sub
         Grenzen_setzen()
         Kurven_neu()
-        Start_Calc_Picture = True
+        Bild_neu()
     End Sub
 
     Private Sub RPMlim_kurve_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
         If RPMlim_kurve_geladen = False Then Exit Sub
         SetSize()
-        Start_Calc_Picture = True
+        Bild_neu()
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TabControl1.SelectedIndexChanged
@@ -321,7 +323,7 @@ Partial Public Class RPMlim_kurve
         A_Konst_P.E2 = NumericUpDown28.Value
         A_Konst_P.E1 = NumericUpDown29.Value
         A_Konst_P.E0 = NumericUpDown30.Value
-        Start_Calc_Picture = True
+        Bild_neu()
     End Sub
 
     ''' <summary>
@@ -346,7 +348,7 @@ Partial Public Class RPMlim_kurve
     End Sub
 
     Private Sub Darstellung_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1.SelectedIndexChanged, RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
-        Start_Calc_Picture = RPMlim_kurve_geladen
+        If RPMlim_kurve_geladen Then Bild_neu()
     End Sub
 
     ''' <summary>
@@ -355,7 +357,7 @@ Partial Public Class RPMlim_kurve
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         A_Konst_P = A_Konst_ORG
         NUD_besetzen(A_Konst_P)
-        Start_Calc_Picture = True
+        Bild_neu()
     End Sub
 
     Private Function zg1_PointValueEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String Handles zg1.PointValueEvent
@@ -365,6 +367,12 @@ Partial Public Class RPMlim_kurve
 #End Region
 
 #Region "Timer: Arbeitspunkt, Bild, Cursor"
+    Private Bild_Anforderung As Boolean = False
+
+    Private Sub Bild_neu()
+        Bild_Anforderung = True
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         If RPMlim_kurve_geladen = False Then Exit Sub
 
@@ -375,6 +383,13 @@ Partial Public Class RPMlim_kurve
         End If
 
         Arbeitspunkt_lesen()
+
+        ' eine Anforderung während eines Durchgangs geht nicht verloren (ThreadTask2 löscht
+        ' Start_Calc_Picture am Ende)
+        If Bild_Anforderung And Task2_aktiv = False Then
+            Bild_Anforderung = False
+            Start_Calc_Picture = True
+        End If
 
         ' neues Hintergrundbild aus ThreadTask2
         If Frame_newh = True And Task2_aktiv = False Then
@@ -391,7 +406,7 @@ Partial Public Class RPMlim_kurve
         If myPane_AP.XAxis.Scale.Max - myPane_AP.XAxis.Scale.Min <> xscalefactor Or myPane_AP.YAxis.Scale.Max - myPane_AP.YAxis.Scale.Min <> yscalefactor Then
             xscalefactor = myPane_AP.XAxis.Scale.Max - myPane_AP.XAxis.Scale.Min
             yscalefactor = myPane_AP.YAxis.Scale.Max - myPane_AP.YAxis.Scale.Min
-            Start_Calc_Picture = True
+            Bild_neu()
         End If
 
         ' Cursor

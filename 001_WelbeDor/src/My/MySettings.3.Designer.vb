@@ -1,4 +1,4 @@
-Option Strict On
+﻿Option Strict On
 Option Explicit On
 
 Namespace My
@@ -279,7 +279,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("5000")>  _
         Public Property RPMlim_kurve_NUD_PE1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PE1"),Decimal)
@@ -303,7 +303,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("5000")>  _
         Public Property RPMlim_kurve_NUD_PM1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PM1"),Decimal)
@@ -327,7 +327,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("5000")>  _
         Public Property RPMlim_kurve_NUD_PS1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PS1"),Decimal)
@@ -351,7 +351,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("500")>  _
         Public Property RPMlim_kurve_NUD_PVE1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVE1"),Decimal)
@@ -375,7 +375,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("500")>  _
         Public Property RPMlim_kurve_NUD_PVM1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVM1"),Decimal)
@@ -399,7 +399,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("500")>  _
         Public Property RPMlim_kurve_NUD_PVS1() As Decimal
             Get
                 Return CType(Me("RPMlim_kurve_NUD_PVS1"),Decimal)
