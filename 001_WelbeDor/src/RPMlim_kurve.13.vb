@@ -100,6 +100,7 @@ Partial Public Class RPMlim_kurve
 
         Motorkonstanten_laden()
         NUD_besetzen(A_Konst_P)
+        Motorkonstanten_übernehmen()
         A_Konst_ORG = A_Konst_P
         A_Konst_R = A_Konst_P
         Stromprofile_laden()
@@ -312,6 +313,11 @@ Partial Public Class RPMlim_kurve
         NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown12.ValueChanged, NumericUpDown15.ValueChanged,
         NumericUpDown28.ValueChanged, NumericUpDown29.ValueChanged, NumericUpDown30.ValueChanged
         If RPMlim_kurve_geladen = False Then Exit Sub
+        Motorkonstanten_übernehmen()
+        Bild_neu()
+    End Sub
+
+    Private Sub Motorkonstanten_übernehmen()
         A_Konst_P.UZK_a = NumericUpDown1.Value
         A_Konst_P.R = NumericUpDown2.Value / 1000
         A_Konst_P.Lq = NumericUpDown3.Value / 1000000
@@ -323,7 +329,6 @@ Partial Public Class RPMlim_kurve
         A_Konst_P.E2 = NumericUpDown28.Value
         A_Konst_P.E1 = NumericUpDown29.Value
         A_Konst_P.E0 = NumericUpDown30.Value
-        Bild_neu()
     End Sub
 
     ''' <summary>
