@@ -118,6 +118,13 @@ Public Class FTB_D1
         zg1.Size = size
 
     End Sub
+    Private Function MyPointValueEvent(ByVal control As ZedGraphControl, ByVal pane As GraphPane,
+        ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     Private Sub MyContextMenuBuilder(ByVal control As ZedGraphControl,
         ByVal menu As ContextMenuStrip, ByVal mousePt As Point,
         ByVal objState As ZedGraphControl.ContextMenuObjectState) Handles zg1.ContextMenuBuilder

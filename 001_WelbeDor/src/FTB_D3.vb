@@ -125,6 +125,13 @@ Public Class FTB_D3
         zg1.Size = New Size(Me.ClientRectangle.Width - 20, Me.ClientRectangle.Height - 20)
     End Sub
 
+    Private Function MyPointValueEvent(ByVal control As ZedGraph.ZedGraphControl, ByVal pane As ZedGraph.GraphPane,
+        ByVal curve As ZedGraph.CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As ZedGraph.PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     ''' <summary>
     ''' Exit For is needed because removing and inserting items during For Each would fail on the
     ''' next iteration.

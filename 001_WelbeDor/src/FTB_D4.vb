@@ -128,6 +128,13 @@ Public Class FTB_D4
         Me.zg1.Size = size_zg
     End Sub
 
+    Private Function MyPointValueEvent(ByVal control As ZedGraphControl, ByVal pane As GraphPane,
+        ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     Private Sub MyContextMenuBuilder(ByVal control As ZedGraphControl, ByVal menu As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point, ByVal objState As ZedGraphControl.ContextMenuObjectState) Handles zg1.ContextMenuBuilder
         ' Save As PosLab...
 

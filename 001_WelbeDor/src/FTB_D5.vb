@@ -126,6 +126,13 @@ Partial Public Class FTB_D5
         zg1.Size = New Size(Me.ClientRectangle.Width - 20, Me.ClientRectangle.Height - 20)
     End Sub
 
+    Private Function MyPointValueEvent(ByVal control As ZedGraphControl, ByVal pane As GraphPane,
+        ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     Private Sub MyContextMenuBuilder(control As ZedGraphControl, menu As ContextMenuStrip, mousePt As Point, objState As ZedGraphControl.ContextMenuObjectState) Handles zg1.ContextMenuBuilder
         Dim it As ToolStripMenuItem = New ToolStripMenuItem
         ' Exit For right after the move, so the loop never continues over the changed item list.

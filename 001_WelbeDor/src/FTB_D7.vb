@@ -130,6 +130,13 @@ Partial Public Class FTB_D7
 
     End Sub
 
+    Private Function MyPointValueEvent(ByVal control As ZedGraphControl, ByVal pane As GraphPane,
+        ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     Private Sub MyContextMenuBuilder(control As ZedGraphControl, menu As ContextMenuStrip, mousePt As Point, objState As ZedGraphControl.ContextMenuObjectState) Handles zg1.ContextMenuBuilder
 
         Dim menuitem As New ToolStripMenuItem

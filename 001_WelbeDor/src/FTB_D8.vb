@@ -112,6 +112,13 @@ Public Class FTB_D8
         zg1.Size = zgSize
     End Sub
 
+    Private Function MyPointValueEvent(ByVal control As ZedGraph.ZedGraphControl, ByVal pane As ZedGraph.GraphPane,
+        ByVal curve As ZedGraph.CurveItem, ByVal iPt As Integer) As String
+        ' Get the PointPair that is under the mouse
+        Dim pt As ZedGraph.PointPair = curve(iPt)
+        Return curve.Label.Text + " is " + Format(pt.Y, "0.0") & " at " + Format(pt.X, "0")
+    End Function 'MyPointValueEvent
+
     Private Sub MyContextMenuBuilder(ByVal control As ZedGraph.ZedGraphControl, ByVal menu As ContextMenuStrip, ByVal mousePt As Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState) Handles zg1.ContextMenuBuilder
         Dim item As ToolStripMenuItem = New ToolStripMenuItem()
         For Each item In menu.Items
