@@ -210,7 +210,7 @@ static float h_value(int block, int n, double t)
     if (block < 32) return (float)(50 * sin(6.283 * x + t * 0.5));              /* B */
     if (block < 48) return (float)(20 + 10 * x + 2 * sin(t + 6.283 * x));      /* C */
     idx = (block - 48) % 2 * 32 + n;                                           /* FTB_D1..D8 */
-    return (float)((block - 48) / 2 + 1) * (float)sin(6.283 * idx / 64.0 + t);
+    return (float)(20 * ((block - 48) / 2 + 1)) * (float)sin(6.283 * idx / 64.0 + t); /* +-20..+-160 of +-200 */
 }
 
 /* the stand-in's own coding: XOR with a running pattern, so coding twice gives the input back */
