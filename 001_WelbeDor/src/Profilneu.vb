@@ -403,6 +403,7 @@ Partial Public Class Profilneu
                     End If
                 ElseIf RadioButton3.Checked Then
                     Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
+                    Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                         NumericUpDown4.Value = n * 100 / 255
                     Else
@@ -410,6 +411,7 @@ Partial Public Class Profilneu
                     End If
                 ElseIf RadioButton4.Checked Then
                     Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
+                    Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                         NumericUpDown4.Value = n * 100 / 255
                     Else
