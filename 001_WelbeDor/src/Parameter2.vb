@@ -50,30 +50,30 @@ Public Class Parameter2
 
             ' The CCW speed control and its label appear only for project 5 or 32. The other
             ' project types have a single speed limit.
-            Parameter2.NumericUpDown15.Visible = True
-            Parameter2.Label13.Visible = True
+            Me.NumericUpDown15.Visible = True
+            Me.Label13.Visible = True
             LORMETRO.T1_Tick = 0
             ' The first argument is 0 for this read and 1 when the limits are sent back.
             LORMETRO.LORMETRO_DLL.Com_J_SLR(0, TXBuffer, RXBuffer)
 
-            Parameter2.Label3.Text = "Spd_CW"
-            Parameter2.Label2.Text = "Spd_CCW"
+            Me.Label3.Text = "Spd_CW"
+            Me.Label2.Text = "Spd_CCW"
 
             ' The reply is used only when byte 2 echoes "J". Otherwise the fields keep their
             ' previous values and the controls stay at the designer default of 100.
             If (RXBuffer(2) = Asc("J")) Then
 
                 ''Funktionen für Motorschutz
-                Parameter2.J_CW_Spd_Abregel = (RXBuffer(4) + (RXBuffer(5) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_CCW_Spd_Abregel = (RXBuffer(6) + (RXBuffer(7) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_MtrCur_Abregel = RXBuffer(8) + (RXBuffer(9) * 256)
-                Parameter2.J_CW_Spd0 = (RXBuffer(10) + (RXBuffer(11) * 256)) / 10 ' Max Drehzahl CW in 0.1rpm
-                Parameter2.J_CCW_Spd0 = (RXBuffer(12) + (RXBuffer(13) * 256)) / 10 ' Max Drehzahl CCW in 0.1rpm
-                Parameter2.J_MtrCur0 = RXBuffer(14) + (RXBuffer(15) * 256) ' Motor (Blockier-)Strom                
-                Parameter2.J_Amps = (RXBuffer(16) + (RXBuffer(17) * 256)) / 10 ' Aktueller Strom in A
+                Me.J_CW_Spd_Abregel = (RXBuffer(4) + (RXBuffer(5) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_CCW_Spd_Abregel = (RXBuffer(6) + (RXBuffer(7) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_MtrCur_Abregel = RXBuffer(8) + (RXBuffer(9) * 256)
+                Me.J_CW_Spd0 = (RXBuffer(10) + (RXBuffer(11) * 256)) / 10 ' Max Drehzahl CW in 0.1rpm
+                Me.J_CCW_Spd0 = (RXBuffer(12) + (RXBuffer(13) * 256)) / 10 ' Max Drehzahl CCW in 0.1rpm
+                Me.J_MtrCur0 = RXBuffer(14) + (RXBuffer(15) * 256) ' Motor (Blockier-)Strom                
+                Me.J_Amps = (RXBuffer(16) + (RXBuffer(17) * 256)) / 10 ' Aktueller Strom in A
                 ' Speed is a 24-bit value over bytes 18 to 20, the only three-byte field in this
                 ' reply.
-                Parameter2.J_Max_RPM = RXBuffer(18) + (RXBuffer(19) * 256) + (RXBuffer(20) * 256 * 256) ''Aktuelle Motor Drehzahl [rpm]
+                Me.J_Max_RPM = RXBuffer(18) + (RXBuffer(19) * 256) + (RXBuffer(20) * 256 * 256) ''Aktuelle Motor Drehzahl [rpm]
 
                 ' Setting Value outside Minimum..Maximum throws ArgumentOutOfRangeException, so
                 ' the ratio is clamped to the control's own range first. Example: a limit of 800
@@ -88,7 +88,7 @@ Public Class Parameter2
 
                 ' Setting Value already raises ValueChanged, which writes the same text. This line
                 ' sets it again with the clamped value.
-                Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
+                Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
                 '----------------------------------------
                 ''     Velocity CW
 
@@ -101,7 +101,7 @@ Public Class Parameter2
                 End If
 
                 ' Shows the chosen percentage as an absolute speed next to the control.
-                Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
+                Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
                 '----------------------------------------
                 ''     Velocity CCW
 
@@ -113,25 +113,25 @@ Public Class Parameter2
                     NumericUpDown15.Value = ((J_CCW_Spd_Abregel / J_CCW_Spd0) * 100)
                 End If
 
-                Parameter2.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
+                Me.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
             End If
 
         Else
-            Parameter2.NumericUpDown15.Visible = False
-            Parameter2.Label13.Visible = False
+            Me.NumericUpDown15.Visible = False
+            Me.Label13.Visible = False
             LORMETRO.T1_Tick = 0
             LORMETRO.LORMETRO_DLL.Com_J_SLR(0, TXBuffer, RXBuffer)
 
             If (RXBuffer(2) = Asc("J")) Then
 
                 ''Funktionen für Motorschutz
-                Parameter2.J_CW_Spd_Abregel = RXBuffer(4) + (RXBuffer(5) * 256) ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_MtrCur_Abregel = RXBuffer(6) + (RXBuffer(7) * 256)
-                Parameter2.J_Spd0 = RXBuffer(8) + (RXBuffer(9) * 256) ' Max Drehzahl in Rpm
-                Parameter2.J_MtrCur0 = RXBuffer(10) + (RXBuffer(11) * 256) ' Motor (Blockier-)Strom
-                Parameter2.J_ITrqRated = RXBuffer(12) + (RXBuffer(13) * 256)
-                Parameter2.J_Amps = RXBuffer(14) + (RXBuffer(15) * 256) ' Aktueller Strom in A
-                Parameter2.J_Max_RPM = RXBuffer(16) + (RXBuffer(17) * 256) ''Aktuelle Motor Drehzahl [rpm]
+                Me.J_CW_Spd_Abregel = RXBuffer(4) + (RXBuffer(5) * 256) ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_MtrCur_Abregel = RXBuffer(6) + (RXBuffer(7) * 256)
+                Me.J_Spd0 = RXBuffer(8) + (RXBuffer(9) * 256) ' Max Drehzahl in Rpm
+                Me.J_MtrCur0 = RXBuffer(10) + (RXBuffer(11) * 256) ' Motor (Blockier-)Strom
+                Me.J_ITrqRated = RXBuffer(12) + (RXBuffer(13) * 256)
+                Me.J_Amps = RXBuffer(14) + (RXBuffer(15) * 256) ' Aktueller Strom in A
+                Me.J_Max_RPM = RXBuffer(16) + (RXBuffer(17) * 256) ''Aktuelle Motor Drehzahl [rpm]
 
                 If (((J_MtrCur_Abregel / J_MtrCur0) * 100) > 100) Then
                     NumericUpDown7.Value = NumericUpDown7.Maximum
@@ -141,7 +141,7 @@ Public Class Parameter2
                     NumericUpDown7.Value = ((J_MtrCur_Abregel / J_MtrCur0) * 100)
                 End If
 
-                Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
+                Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
                 '----------------------------------------
                 ''     Velocity CW
 
@@ -153,7 +153,7 @@ Public Class Parameter2
                     NumericUpDown10.Value = ((J_CW_Spd_Abregel / J_Spd0) * 100)
                 End If
 
-                Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
+                Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
 
             End If
 
@@ -164,9 +164,9 @@ Public Class Parameter2
     Private Sub NumericUpDown7_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown7.ValueChanged
 
         If ((LORMETRO.MStatus(LORMETRO.Zone).Projekt = 5) Or (LORMETRO.MStatus(LORMETRO.Zone).Projekt = 32)) Then
-            Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
+            Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
         Else
-            Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
+            Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
         End If
 
     End Sub
@@ -174,9 +174,9 @@ Public Class Parameter2
     Private Sub NumericUpDown10_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown10.ValueChanged
 
         If ((LORMETRO.MStatus(LORMETRO.Zone).Projekt = 5) Or (LORMETRO.MStatus(LORMETRO.Zone).Projekt = 32)) Then
-            Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
+            Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
         Else
-            Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
+            Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
         End If
 
     End Sub
@@ -188,7 +188,7 @@ Public Class Parameter2
     Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown15.ValueChanged
 
         If ((LORMETRO.MStatus(LORMETRO.Zone).Projekt = 5) Or (LORMETRO.MStatus(LORMETRO.Zone).Projekt = 32)) Then
-            Parameter2.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
+            Me.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
         End If
 
     End Sub
@@ -227,9 +227,9 @@ Public Class Parameter2
             If (RXBuffer(2) = Asc("J")) Then
 
                 ''Funktionen für Motorschutz
-                Parameter2.J_CW_Spd_Abregel = (RXBuffer(4) + (RXBuffer(5) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_CCW_Spd_Abregel = (RXBuffer(6) + (RXBuffer(7) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_MtrCur_Abregel = RXBuffer(8) + (RXBuffer(9) * 256)
+                Me.J_CW_Spd_Abregel = (RXBuffer(4) + (RXBuffer(5) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_CCW_Spd_Abregel = (RXBuffer(6) + (RXBuffer(7) * 256)) / 10 ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_MtrCur_Abregel = RXBuffer(8) + (RXBuffer(9) * 256)
 
                 If (((J_CW_Spd_Abregel / J_CW_Spd0) * 100) > 100) Then
                     NumericUpDown10.Value = NumericUpDown10.Maximum
@@ -239,7 +239,7 @@ Public Class Parameter2
                     NumericUpDown10.Value = ((J_CW_Spd_Abregel / J_CW_Spd0) * 100)
                 End If
 
-                Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
+                Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_CW_Spd0) / 10000), "0") + " RPM"
                 '----------------------------------------
                 ''     Velocity CCW
 
@@ -251,7 +251,7 @@ Public Class Parameter2
                     NumericUpDown15.Value = ((J_CCW_Spd_Abregel / J_CCW_Spd0) * 100)
                 End If
 
-                Parameter2.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
+                Me.Label13.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown15.Value * J_CCW_Spd0) / 10000), "0") + " RPM"
                 '----------------------------------------
                 ''Drehmoment
 
@@ -263,7 +263,7 @@ Public Class Parameter2
                     NumericUpDown7.Value = ((J_MtrCur_Abregel / J_MtrCur0) * 100)
                 End If
 
-                Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
+                Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / 10000), "0.0") + " Aac"
 
             End If
 
@@ -287,8 +287,8 @@ Public Class Parameter2
             If (RXBuffer(2) = Asc("J")) Then
 
                 ''Funktionen für Motorschutz
-                Parameter2.J_CW_Spd_Abregel = RXBuffer(4) + (RXBuffer(5) * 256) ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
-                Parameter2.J_MtrCur_Abregel = RXBuffer(6) + (RXBuffer(7) * 256)
+                Me.J_CW_Spd_Abregel = RXBuffer(4) + (RXBuffer(5) * 256) ''Rückgabewert der von der Einheit abgeregelt wurde in [0.1rpm]
+                Me.J_MtrCur_Abregel = RXBuffer(6) + (RXBuffer(7) * 256)
 
                 ' Torque Limit
                 If (((J_MtrCur_Abregel / J_MtrCur0) * 100) > 100) Then
@@ -299,7 +299,7 @@ Public Class Parameter2
                     NumericUpDown7.Value = ((J_MtrCur_Abregel / J_MtrCur0) * 100)
                 End If
 
-                Parameter2.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
+                Me.Label8.Text = "[%] " + Format(((J_Amps * NumericUpDown7.Value * J_MtrCur0) / J_ITrqRated) / 1000, "0.0") + " Aac"
                 '----------------------------------------
                 '  Velocity
 
@@ -312,7 +312,7 @@ Public Class Parameter2
                     NumericUpDown10.Value = ((J_CW_Spd_Abregel / J_Spd0) * 100)
                 End If
 
-                Parameter2.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
+                Me.Label11.Text = "[%] " + Format(((J_Max_RPM * NumericUpDown10.Value * J_Spd0) / 109.22) / 10000, "0") + " RPM"
 
             End If
         End If

@@ -63,14 +63,14 @@ Partial Class Parameter_SLR
         ' above 100 shows the Maximum and one below 1 shows the Minimum. Without PW_DA it always
         ' shows 100. Example: a base of 500.0 and a limit of 250.0 give 50.
         If LORMETRO.PW_DA Then
-            Parameter2.J_Spd0 = ((LORMETRO.RD_Data(136) + LORMETRO.RD_Data(137) * 256)) / 10
+            Parameter2.J_CW_Spd0 = ((LORMETRO.RD_Data(136) + LORMETRO.RD_Data(137) * 256)) / 10
             Parameter2.J_CW_Spd_Abregel = ((LORMETRO.RD_Data(168) + LORMETRO.RD_Data(169) * 256)) / 10
-            If (Parameter2.J_CW_Spd_Abregel / Parameter2.J_Spd0 * 100) > 100 Then
+            If (Parameter2.J_CW_Spd_Abregel / Parameter2.J_CW_Spd0 * 100) > 100 Then
                 NumericUpDown29.Value = NumericUpDown29.Maximum
-            ElseIf (Parameter2.J_CW_Spd_Abregel / Parameter2.J_Spd0 * 100) < 1 Then
+            ElseIf (Parameter2.J_CW_Spd_Abregel / Parameter2.J_CW_Spd0 * 100) < 1 Then
                 NumericUpDown29.Value = NumericUpDown29.Minimum
             Else
-                NumericUpDown29.Value = (Parameter2.J_CW_Spd_Abregel / Parameter2.J_Spd0 * 100)
+                NumericUpDown29.Value = (Parameter2.J_CW_Spd_Abregel / Parameter2.J_CW_Spd0 * 100)
             End If
         Else
             NumericUpDown29.Value = 100

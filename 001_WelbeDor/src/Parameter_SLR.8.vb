@@ -1,0 +1,675 @@
+Imports System.IO
+
+Partial Class Parameter_SLR
+    Inherits System.Windows.Forms.Form
+
+    ' Set while the ke and rpm/V fields update each other, so the pair does not ping-pong.
+    Private ke_sync As Boolean = False
+
+    ''' <summary>
+    ''' Restores the window, fills the input-function lists, reads the parameter image from the
+    ''' device and shows it. The edit handlers write back only after Init_ready.
+    ''' </summary>
+    Private Sub Parameter_SLR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Init_ready = False
+        If Screen.AllScreens.Length < My.Settings.parameter_SLR_screen Then
+            LORMETRO.Screens_changed = True
+        End If
+        My.Settings.parameter_SLR_screen = Screen.AllScreens.Length
+        My.Settings.Save()
+
+        ' Screensize & location restoring
+        If Not (My.Settings.parameter_SLR_position.IsEmpty) Then
+            Me.Size = My.Settings.parameter_SLR_size
+            Me.Location = My.Settings.parameter_SLR_position
+        End If
+        If (LORMETRO.Screens_changed) Then
+            If (Screen.PrimaryScreen.WorkingArea.Contains(Me.Location) = False) Then
+                Me.CenterToScreen()
+            End If
+        End If
+
+        ' The three input functions, in the order of their codes 0..4 in bytes 26/27.
+        For Each cb As ComboBox In New ComboBox() {ComboBox6, ComboBox8, ComboBox9}
+            cb.Items.Clear()
+            cb.Items.AddRange(New Object() {"no function", "HALL-Sensor-Stop", "enable PreCharge/MainSwitch", "suspend Trace-Recording", "clear Faults (if any), same as Servo = neutral"})
+        Next
+
+        LORMETRO.T1_Tick = 0
+        LORMETRO.LORMETRO_DLL.COM_9C(LORMETRO.RD_Data)
+        For i = 0 To 15
+            Parameterfile_neu(i) = LORMETRO.RD_Data(208 + i)
+        Next
+        Label7.Text = My.Resources.Resource1.aktiveParameter & ": " & Parameterfile_Name(Parameterfile_neu)
+
+        Vars_aus_EEPROM_SLR()
+
+        NumericUpDown39_value_alt = NumericUpDown39.Value
+        NumericUpDown40_value_alt = NumericUpDown40.Value
+        NumericUpDown41_value_alt = NumericUpDown41.Value
+        NumericUpDown42_value_alt = NumericUpDown42.Value
+        NumericUpDown43_value_alt = NumericUpDown43.Value
+        NumericUpDown44_value_alt = NumericUpDown44.Value
+        Init_ready = True
+    End Sub
+
+    Private Sub Parameter_SLR_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If (Me.WindowState = FormWindowState.Normal) Then
+            My.Settings.parameter_SLR_size = Me.Size
+            My.Settings.parameter_SLR_position = Me.Location
+            My.Settings.Save()
+        End If
+        Timer1.Enabled = False
+        Timer2.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' The name kept in 16 bytes, up to the first zero.
+    ''' </summary>
+    Private Function Parameterfile_Name(ByVal Name As Byte()) As String
+        Dim s As String = ""
+        For i = 0 To 15
+            If Name(i) = 0 Then Exit For
+            s = s & Chr(Name(i))
+        Next
+        Return s
+    End Function
+
+    ' ---------------------------------------------------------------------------------------
+    ' Buttons
+
+    ''' <summary>
+    ''' Writes the parameter image (RD_Data 0..207 and the parameter file name) to the device.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        LORMETRO.T1_Tick = 0
+        LORMETRO.LORMETRO_DLL.COM_Z_SLR(LORMETRO.RD_Data, LORMETRO.Parameterfile)
+        Me.Close()
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the parameter image as the device encodes it (COM_Codieren) in a .slc file; the name
+    ''' (at most 16 characters without extension) becomes the parameter file name.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim dlg As New SaveFileDialog
+        dlg.Filter = "SLC (*.slc)|*.slc"
+        dlg.InitialDirectory = LORMETRO.Arbeitsverzeichnis
+        If dlg.ShowDialog() <> DialogResult.OK Then Return
+        Parameter_speichern(dlg.FileName)
+    End Sub
+
+    Friend Sub Parameter_speichern(ByVal Datei As String)
+        Dim Name As String = Path.GetFileNameWithoutExtension(Datei)
+        File_Name_Len_ohne_Erweiterung = Math.Min(Name.Length, 255)
+        If Name.Length > 16 Then
+            MsgBox(My.Resources.Resource1.Dateinamezulang, MsgBoxStyle.Critical)
+            Return
+        End If
+        For i = 0 To 16
+            File_Name(i) = 0
+            Parameterfile_neu(i) = 0
+        Next
+        For i = 0 To Name.Length - 1
+            File_Name(i) = CByte(AscW(Name(i)) And &HFF)
+            Parameterfile_neu(i) = File_Name(i)
+        Next
+        For i = 0 To 16
+            LORMETRO.Parameterfile(i) = Parameterfile_neu(i)
+        Next
+
+        For i = 0 To 255
+            SLCdata(i) = LORMETRO.RD_Data(i)
+        Next
+        For i = 0 To 15
+            SLCdata(208 + i) = Parameterfile_neu(i)
+        Next
+        LORMETRO.T1_Tick = 0
+        LORMETRO.LORMETRO_DLL.COM_Codieren(SLCdata)
+
+        SLC = New FileStream(Datei, FileMode.Create)
+        Try
+            SLC.Write(SLCdata, 0, 256)
+        Finally
+            SLC.Close()
+        End Try
+        Label7.Text = My.Resources.Resource1.aktiveParameter & ": " & Name
+    End Sub
+
+    ''' <summary>
+    ''' Opens a .slc file: the device decodes it (COM_Decodieren); a file for another controller
+    ''' type or a newer firmware is refused. The parameters (0..207) are shown and are written with
+    ''' Button1 under the file's name.
+    ''' </summary>
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "SLC (*.slc)|*.slc"
+        dlg.InitialDirectory = LORMETRO.Arbeitsverzeichnis
+        If dlg.ShowDialog() <> DialogResult.OK Then Return
+        Parameter_laden(dlg.FileName)
+    End Sub
+
+    Friend Sub Parameter_laden(ByVal Datei As String)
+        Dim Name As String = Path.GetFileNameWithoutExtension(Datei)
+        Dim Daten As Byte() = File.ReadAllBytes(Datei)
+        If Daten.Length <> 256 Then
+            MsgBox(My.Resources.Resource1.SLCFilefehlerhaft, MsgBoxStyle.Critical)
+            Return
+        End If
+        For i = 0 To 255
+            SLCdata(i) = Daten(i)
+        Next
+        LORMETRO.T1_Tick = 0
+        LORMETRO.LORMETRO_DLL.COM_Decodieren(SLCdata)
+
+        ' The identity bytes of the decoded image (DEVICE_CONTRACT: 230 Projekt, 237.. Type) must
+        ' match this controller, its version bytes (190/191) must not be newer than its firmware.
+        Dim Typ As String = ""
+        For i = 237 To 244
+            If SLCdata(i) = 0 Then Exit For
+            Typ = Typ & Chr(SLCdata(i))
+        Next
+        Dim Datei_Version As Integer = ((SLCdata(191) And &HF0) >> 4) * 1000 + (SLCdata(191) And &HF) * 100 + ((SLCdata(190) And &HF0) >> 4) * 10 + (SLCdata(190) And &HF)
+        If Typ = "" Then
+            MsgBox(My.Resources.Resource1.SLCFilenichtkompatibel, MsgBoxStyle.Critical)
+            Return
+        End If
+        If (SLCdata(230) <> LORMETRO.MStatus(LORMETRO.Zone).Projekt) Or (Typ <> LORMETRO.MStatus(LORMETRO.Zone).Type) Then
+            MsgBox(My.Resources.Resource1.SLCFilenichtkompatibel2, MsgBoxStyle.Critical)
+            Return
+        End If
+        If Datei_Version > LORMETRO.Version Then
+            MsgBox(My.Resources.Resource1.SLCFilenichtkompatibel3, MsgBoxStyle.Critical)
+            Return
+        End If
+
+        For i = 0 To 207
+            LORMETRO.RD_Data(i) = SLCdata(i)
+        Next
+        For i = 0 To 16
+            Parameterfile_neu(i) = 0
+        Next
+        For i = 0 To Math.Min(Name.Length, 16) - 1
+            Parameterfile_neu(i) = CByte(AscW(Name(i)) And &HFF)
+        Next
+        For i = 0 To 16
+            LORMETRO.Parameterfile(i) = Parameterfile_neu(i)
+        Next
+        Parameter_geladen = True
+
+        Init_ready = False
+        Vars_aus_EEPROM_SLR()
+        NumericUpDown39_value_alt = NumericUpDown39.Value
+        NumericUpDown40_value_alt = NumericUpDown40.Value
+        NumericUpDown41_value_alt = NumericUpDown41.Value
+        NumericUpDown42_value_alt = NumericUpDown42.Value
+        NumericUpDown43_value_alt = NumericUpDown43.Value
+        NumericUpDown44_value_alt = NumericUpDown44.Value
+        Init_ready = True
+        Label7.Text = My.Resources.Resource1.geladeneParameter & ": " & Name
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Limits
+
+    Private Sub NumericUpDown64_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown64.ValueChanged
+        If Not Init_ready Then Return
+        Max_RPM = CInt(NumericUpDown64.Value)
+        Max_RPM_changed = (Max_RPM <> Max_RPM_alt)
+        LORMETRO.RD_Data(146) = Max_RPM And &HFF
+        LORMETRO.RD_Data(147) = (Max_RPM >> 8) And &HFF
+        LORMETRO.RD_Data(184) = (Max_RPM >> 16) And &HFF
+        NumericUpDown17.Maximum = Max_RPM
+        SLR_label_sync()
+    End Sub
+
+    ''' <summary>
+    ''' The current range (bytes 36/37 in 0.1 A). The current fields are percentages of it, so
+    ''' they are rescaled to keep their amps.
+    ''' </summary>
+    Private Sub NumericUpDown63_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown63.ValueChanged
+        If Not Init_ready Then Return
+        Dim Amps_neu As Integer = CInt(NumericUpDown63.Value)
+        Dim f As Decimal = CDec(Amps) / Amps_neu
+        Amps = Amps_neu
+        Amps_alt = Amps_neu
+        LORMETRO.RD_Data(36) = (Amps * 10) And &HFF
+        LORMETRO.RD_Data(37) = ((Amps * 10) >> 8) And &HFF
+        For Each n As NumericUpDown In New NumericUpDown() {NumericUpDown36, NumericUpDown37, NumericUpDown16, NumericUpDown49, NumericUpDown62, NumericUpDown38}
+            Dim v As Decimal = Math.Round(n.Value * f)
+            If v > n.Maximum Then v = n.Maximum
+            If v < n.Minimum Then v = n.Minimum
+            n.Value = v
+        Next
+        Wort_schreiben(158, NumericUpDown36.Value)
+        Wort_schreiben(160, NumericUpDown37.Value)
+        Wort_schreiben(162, NumericUpDown16.Value)
+        Wort_schreiben(18, NumericUpDown49.Value)
+        Wort_schreiben(24, NumericUpDown62.Value)
+        Wort_schreiben(40, NumericUpDown38.Value)
+        SLR_label_sync()
+    End Sub
+
+    ''' <summary>
+    ''' A 16-bit value, low byte first, as Vars_aus_EEPROM_SLR reads it (RD_Data(i) + RD_Data(i+1)*256).
+    ''' </summary>
+    Private Sub Wort_schreiben(ByVal i As Integer, ByVal Wert As Decimal)
+        Dim w As Integer = CInt(Math.Round(Wert))
+        LORMETRO.RD_Data(i) = w And &HFF
+        LORMETRO.RD_Data(i + 1) = (w >> 8) And &HFF
+    End Sub
+
+    ' Imid (18/19): the low point may not lie above it.
+    Private Sub NumericUpDown49_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown49.ValueChanged
+        NumericUpDown62.Maximum = CInt(NumericUpDown49.Value)
+        If Not Init_ready Then Return
+        Wort_schreiben(18, NumericUpDown49.Value)
+        Wort_schreiben(24, NumericUpDown62.Value)
+        SLR_label_sync()
+    End Sub
+
+    ' Ilow (24/25)
+    Private Sub NumericUpDown62_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown62.ValueChanged
+        If Not Init_ready Then Return
+        Wort_schreiben(24, NumericUpDown62.Value)
+        SLR_label_sync()
+    End Sub
+
+    ' Vlow (16/17): not above the middle point's rpm.
+    Private Sub NumericUpDown50_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown50.ValueChanged
+        If Not Init_ready Then Return
+        If NumericUpDown50.Value > NumericUpDown17.Value Then NumericUpDown50.Value = NumericUpDown17.Value
+        Wort_schreiben(16, NumericUpDown50.Value)
+        SLR_label_sync()
+    End Sub
+
+    ' Generator current (40/41); locked by Vars_aus_EEPROM_SLR without the option.
+    Private Sub NumericUpDown38_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown38.ValueChanged
+        If Not Init_ready Then Return
+        Wort_schreiben(40, NumericUpDown38.Value)
+        SLR_label_sync()
+    End Sub
+
+    Private Sub NumericUpDown35_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown35.ValueChanged
+        If Not Init_ready Then Return
+        LORMETRO.RD_Data(90) = CByte(NumericUpDown35.Value)
+    End Sub
+
+    Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown15.ValueChanged
+        If Not Init_ready Then Return
+        LORMETRO.RD_Data(91) = CByte(NumericUpDown15.Value)
+    End Sub
+
+    ''' <summary>
+    ''' The middle point (byte 14 bit 7): with it the middle rpm starts at 2 and the low point is
+    ''' editable.
+    ''' </summary>
+    Private Sub CheckBox32_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox32.CheckedChanged
+        If CheckBox32.Checked Then
+            CheckBox32.Text = "Enabled"
+            NumericUpDown17.Minimum = 2
+            NumericUpDown50.Enabled = True
+            NumericUpDown62.Enabled = True
+        Else
+            CheckBox32.Text = "Disabled"
+            NumericUpDown17.Minimum = 0
+            NumericUpDown50.Enabled = False
+            NumericUpDown62.Enabled = False
+        End If
+        If Not Init_ready Then Return
+        Bit_schreiben(14, &H80, CheckBox32.Checked)
+    End Sub
+
+    Private Sub Bit_schreiben(ByVal i As Integer, ByVal Maske As Byte, ByVal Gesetzt As Boolean)
+        If Gesetzt Then
+            LORMETRO.RD_Data(i) = LORMETRO.RD_Data(i) Or Maske
+        Else
+            LORMETRO.RD_Data(i) = LORMETRO.RD_Data(i) And (Not Maske)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' CheckBox10..29: bits 0..3 of bytes 56 (RPM), 57 (IMOT), 58 (IGEN), 59 (IALS), 60 (IBRK).
+    ''' The forced masks have already locked the boxes they force.
+    ''' </summary>
+    Private Sub CheckBox10_29_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox10.CheckedChanged, CheckBox11.CheckedChanged, CheckBox12.CheckedChanged, CheckBox13.CheckedChanged,
+            CheckBox14.CheckedChanged, CheckBox15.CheckedChanged, CheckBox16.CheckedChanged, CheckBox17.CheckedChanged,
+            CheckBox18.CheckedChanged, CheckBox19.CheckedChanged, CheckBox20.CheckedChanged, CheckBox21.CheckedChanged,
+            CheckBox22.CheckedChanged, CheckBox23.CheckedChanged, CheckBox24.CheckedChanged, CheckBox25.CheckedChanged,
+            CheckBox26.CheckedChanged, CheckBox27.CheckedChanged, CheckBox28.CheckedChanged, CheckBox29.CheckedChanged
+        Dim cb As CheckBox = CType(sender, CheckBox)
+        If cb.Checked Then
+            cb.Text = "Enabled"
+        Else
+            cb.Text = "Disabled"
+        End If
+        If Not Init_ready Then Return
+        Dim n As Integer = CInt(cb.Name.Substring(8)) - 10
+        Bit_schreiben(56 + n \ 4, CByte(1 << (n Mod 4)), cb.Checked)
+    End Sub
+
+    ' Byte 67 bit 4, inverted: set means disabled.
+    Private Sub CheckBox33_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox33.CheckedChanged
+        If CheckBox33.Checked Then
+            CheckBox33.Text = "enabled"
+        Else
+            CheckBox33.Text = "disabled"
+        End If
+        If Not Init_ready Then Return
+        Bit_schreiben(67, &H10, Not CheckBox33.Checked)
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Regulators: gains as Singles; a value at the field's Maximum lies beyond the allowed range
+    ' and is refused.
+
+    Private Function Regler_Wert(ByVal n As NumericUpDown, ByRef Wert_alt As Decimal, ByVal i As Integer) As Boolean
+        If Not Init_ready Then Return False
+        If n.Value >= n.Maximum Then
+            MsgBox(My.Resources.Resource1.Eingabeungültig, MsgBoxStyle.Exclamation)
+            n.Value = Wert_alt
+            Return False
+        End If
+        Wert_alt = n.Value
+        LORMETRO.dec_to_Byte(n.Value, LORMETRO.RD_Data, i)
+        Return True
+    End Function
+
+    Private Sub NumericUpDown39_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown39.ValueChanged
+        Regler_Wert(NumericUpDown39, NumericUpDown39_value_alt, 68)
+    End Sub
+
+    Private Sub NumericUpDown40_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown40.ValueChanged
+        Regler_Wert(NumericUpDown40, NumericUpDown40_value_alt, 84)
+    End Sub
+
+    Private Sub NumericUpDown41_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown41.ValueChanged
+        Regler_Wert(NumericUpDown41, NumericUpDown41_value_alt, 92)
+    End Sub
+
+    Private Sub NumericUpDown42_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown42.ValueChanged
+        Regler_Wert(NumericUpDown42, NumericUpDown42_value_alt, 96)
+    End Sub
+
+    Private Sub NumericUpDown43_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown43.ValueChanged
+        Regler_Wert(NumericUpDown43, NumericUpDown43_value_alt, 104)
+    End Sub
+
+    Private Sub NumericUpDown44_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown44.ValueChanged
+        Regler_Wert(NumericUpDown44, NumericUpDown44_value_alt, 108)
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Motor: ke [Vs] and rpm/V convert into each other with the pole pairs (NumericUpDown55).
+
+    Private Function ke_rpmV(ByVal Wert As Decimal) As Decimal
+        If Wert = 0 Or NumericUpDown55.Value = 0 Then Return 0
+        Return CDec(30 * Math.Sqrt(2) / Math.PI / Wert / NumericUpDown55.Value / Math.Sqrt(6))
+    End Function
+
+    Private Sub Wert_setzen(ByVal n As NumericUpDown, ByVal Wert As Decimal)
+        If Wert > n.Maximum Then
+            n.Value = n.Maximum
+        ElseIf Wert < n.Minimum Then
+            n.Value = n.Minimum
+        Else
+            n.Value = Wert
+        End If
+    End Sub
+
+    Private Sub NumericUpDown54_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown54.ValueChanged
+        If Not Init_ready Then Return
+        If Not ke_sync Then
+            ke_sync = True
+            Wert_setzen(NumericUpDown56, ke_rpmV(NumericUpDown54.Value))
+            ke_sync = False
+        End If
+        LORMETRO.dec_to_Byte(NumericUpDown54.Value, LORMETRO.RD_Data, 44)
+    End Sub
+
+    Private Sub NumericUpDown56_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown56.ValueChanged
+        If Not Init_ready Or ke_sync Then Return
+        ke_sync = True
+        Wert_setzen(NumericUpDown54, ke_rpmV(NumericUpDown56.Value))
+        ke_sync = False
+        LORMETRO.dec_to_Byte(NumericUpDown54.Value, LORMETRO.RD_Data, 44)
+    End Sub
+
+    ' The measured ke of the identification, shown as rpm/V beside it.
+    Private Sub NumericUpDown10_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown10.ValueChanged
+        Wert_setzen(NumericUpDown9, ke_rpmV(NumericUpDown10.Value))
+    End Sub
+
+    Private Sub NumericUpDown12_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown12.ValueChanged
+        Wert_setzen(NumericUpDown14, ke_rpmV(NumericUpDown12.Value))
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' SLQ thresholds (0.01 units): 75 > 76 > 77 > 78, at least 0.01 apart.
+
+    Private Sub Schwellen_ordnen()
+        If NumericUpDown75.Value < NumericUpDown76.Value + 0.01D Then
+            Wert_setzen(NumericUpDown76, NumericUpDown75.Value - 0.01D)
+        End If
+        If NumericUpDown76.Value < NumericUpDown77.Value + 0.01D Then
+            Wert_setzen(NumericUpDown77, NumericUpDown76.Value - 0.01D)
+        End If
+        If NumericUpDown77.Value < NumericUpDown78.Value + 0.01D Then
+            Wert_setzen(NumericUpDown78, NumericUpDown77.Value - 0.01D)
+        End If
+        Wort_schreiben(156, NumericUpDown75.Value * 100)
+        Wort_schreiben(132, NumericUpDown76.Value * 100)
+        Wort_schreiben(130, NumericUpDown77.Value * 100)
+        Wort_schreiben(102, NumericUpDown78.Value * 100)
+    End Sub
+
+    Private Sub NumericUpDown75_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown75.ValueChanged
+        If Not Init_ready Then Return
+        Schwellen_ordnen()
+    End Sub
+
+    Private Sub NumericUpDown76_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown76.ValueChanged
+        If Not Init_ready Then Return
+        If NumericUpDown76.Value > NumericUpDown75.Value - 0.01D Then Wert_setzen(NumericUpDown76, NumericUpDown75.Value - 0.01D)
+        Schwellen_ordnen()
+    End Sub
+
+    Private Sub NumericUpDown77_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown77.ValueChanged
+        If Not Init_ready Then Return
+        If NumericUpDown77.Value > NumericUpDown76.Value - 0.01D Then Wert_setzen(NumericUpDown77, NumericUpDown76.Value - 0.01D)
+        Schwellen_ordnen()
+    End Sub
+
+    Private Sub NumericUpDown78_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown78.ValueChanged
+        If Not Init_ready Then Return
+        If NumericUpDown78.Value > NumericUpDown77.Value - 0.01D Then Wert_setzen(NumericUpDown78, NumericUpDown77.Value - 0.01D)
+        Schwellen_ordnen()
+    End Sub
+
+    ' Low nibble of byte 120.
+    Private Sub ComboBox16_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox16.SelectedIndexChanged
+        If Not Init_ready Then Return
+        Dim m As Byte = 0
+        If ComboBox16.SelectedItem = "battery indicator" Then
+            m = 1
+        ElseIf ComboBox16.SelectedItem = "(mode2)" Then
+            m = 2
+        ElseIf ComboBox16.SelectedItem = "(mode3)" Then
+            m = 3
+        End If
+        LORMETRO.RD_Data(120) = (LORMETRO.RD_Data(120) And &HF0) Or m
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Operating mode: low three bits of byte 67.
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
+        If Not Init_ready Then Return
+        Dim m As Byte = 0
+        If ComboBox2.SelectedItem = "TEST (Factory)" Then
+            m = 1
+            LORMETRO.PotiToolStripMenuItem.Visible = True
+            LORMETRO.PotiToolStripMenuItem.Enabled = True
+            LORMETRO.Poti_vorhanden = True
+            LORMETRO.Poti_Mode1 = True
+        ElseIf ComboBox2.SelectedItem = "Servo" Then
+            m = 2
+        ElseIf ComboBox2.SelectedItem = "Poti" Then
+            m = 3
+        ElseIf ComboBox2.SelectedItem = "Can" Then
+            m = 4
+        End If
+        LORMETRO.RD_Data(67) = (LORMETRO.RD_Data(67) And &HF8) Or m
+        ' The Poti fields: always with firmware 840 on Projekt 32, else only in mode Poti.
+        If Not ((LORMETRO.Version >= 840) And (LORMETRO.MStatus(LORMETRO.Zone).Projekt = 32)) Then
+            NumericUpDown69.Visible = (m = 3)
+            Label182.Visible = (m = 3)
+            Label181.Visible = (m = 3)
+            NumericUpDown70.Visible = (m = 3)
+            Label185.Visible = (m = 3)
+            Label184.Visible = (m = 3)
+        End If
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Inputs (bytes 26/27): bit 15 set = one function for all inputs (ComboBox10), else three
+    ' 4-bit codes (ComboBox6, 8, 9). Outputs (28/29): bit 15 set = ComboBox14, else ComboBox7,
+    ' 15, 18.
+
+    Private Sub rb56()
+        ComboBox10.Enabled = RadioButton5.Checked
+        ComboBox6.Enabled = Not RadioButton5.Checked
+        ComboBox8.Enabled = Not RadioButton5.Checked
+        ComboBox9.Enabled = Not RadioButton5.Checked
+        If Not Init_ready Then Return
+        Dim w As Integer
+        If RadioButton5.Checked Then
+            Dim f As Integer = 0
+            If ComboBox10.SelectedItem = "HALL-Position-Sensors" Then
+                f = 1
+            ElseIf ComboBox10.SelectedItem = "Encoder AB+I" Then
+                f = 2
+            ElseIf ComboBox10.SelectedItem = "Key Control" Then
+                f = 3
+            End If
+            w = &H8000 Or f
+        Else
+            w = Math.Max(ComboBox6.SelectedIndex, 0) Or (Math.Max(ComboBox8.SelectedIndex, 0) << 4) Or (Math.Max(ComboBox9.SelectedIndex, 0) << 8)
+        End If
+        LORMETRO.RD_Data(26) = w And &HFF
+        LORMETRO.RD_Data(27) = (w >> 8) And &HFF
+    End Sub
+
+    ''' <summary>
+    ''' With one function for all inputs, the three inputs' pictures and roles follow it.
+    ''' </summary>
+    Private Sub cb10()
+        Dim Rollen As String() = {"", "", ""}
+        If ComboBox10.SelectedItem = "HALL-Position-Sensors" Then
+            Rollen = New String() {"HALL A", "HALL B", "HALL C"}
+        ElseIf ComboBox10.SelectedItem = "Encoder AB+I" Then
+            Rollen = New String() {"A", "B", "I"}
+        ElseIf ComboBox10.SelectedItem = "Key Control" Then
+            Rollen = New String() {"Key 1", "Key 2", "Key 3"}
+        End If
+        Label201.Text = Rollen(0)
+        Label202.Text = Rollen(1)
+        Label203.Text = Rollen(2)
+        PictureBox1.Visible = RadioButton5.Checked And Rollen(0) <> ""
+        PictureBox2.Visible = PictureBox1.Visible
+        PictureBox3.Visible = PictureBox1.Visible
+    End Sub
+
+    Private Sub rb78()
+        ComboBox14.Enabled = RadioButton7.Checked
+        ComboBox7.Enabled = Not RadioButton7.Checked
+        ComboBox15.Enabled = Not RadioButton7.Checked
+        ComboBox18.Enabled = Not RadioButton7.Checked
+        If Not Init_ready Then Return
+        Dim w As Integer
+        If RadioButton7.Checked Then
+            w = &H8000
+            If ComboBox14.SelectedItem = "Test" Then w = &HFFFF
+        Else
+            w = Math.Max(ComboBox7.SelectedIndex, 0) Or (Math.Max(ComboBox15.SelectedIndex, 0) << 4) Or (Math.Max(ComboBox18.SelectedIndex, 0) << 8)
+        End If
+        LORMETRO.RD_Data(28) = w And &HFF
+        LORMETRO.RD_Data(29) = (w >> 8) And &HFF
+    End Sub
+
+    Private Sub RadioButton5_6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged, RadioButton6.CheckedChanged
+        If Not Init_ready Or Not CType(sender, RadioButton).Checked Then Return
+        rb56()
+        cb10()
+    End Sub
+
+    Private Sub RadioButton7_8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged, RadioButton8.CheckedChanged
+        If Not Init_ready Or Not CType(sender, RadioButton).Checked Then Return
+        rb78()
+    End Sub
+
+    Private Sub ComboBox10_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox10.SelectedIndexChanged
+        If Not Init_ready Then Return
+        cb10()
+        rb56()
+    End Sub
+
+    Private Sub ComboBox14_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox14.SelectedIndexChanged
+        If Not Init_ready Then Return
+        If ComboBox14.SelectedItem = "Test" Then
+            CheckBox101.Enabled = True
+            CheckBox102.Enabled = True
+            CheckBox3.Enabled = True
+        Else
+            CheckBox101.Enabled = False
+            CheckBox101.Checked = False
+            CheckBox102.Enabled = False
+            CheckBox102.Checked = False
+            CheckBox3.Enabled = False
+            CheckBox3.Checked = False
+        End If
+        rb78()
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+    ' Power up: the picture shows the chosen state of precharge (P) and main switch (M).
+
+    Private Sub Power_UP_Bild()
+        start_precharge = RadioButton1.Checked
+        main_switch = RadioButton4.Checked
+        If start_precharge And main_switch Then
+            Power_UP_TP.BackgroundImage = My.Resources.Resources.Power_UP_Pon_Mon
+        ElseIf start_precharge Then
+            Power_UP_TP.BackgroundImage = My.Resources.Resources.Power_UP_Pon_Moff
+        ElseIf main_switch Then
+            Power_UP_TP.BackgroundImage = My.Resources.Resources.Power_UP_Poff_Mon
+        Else
+            Power_UP_TP.BackgroundImage = My.Resources.Resources.Power_UP_Poff_Moff
+        End If
+    End Sub
+
+    Private Sub RadioButton1_4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged, RadioButton4.CheckedChanged
+        Power_UP_Bild()
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------
+
+    ''' <summary>
+    ''' The labels beside the percentage fields show what they mean in amps and rpm.
+    ''' </summary>
+    Private Sub SLR_label_sync()
+        Label53.Text = "% = " & Format(Amps * NumericUpDown36.Value / 100, "0.0") & " A"
+        Label40.Text = "% = " & Format(Amps * NumericUpDown38.Value / 100, "0.0") & " A"
+        Label54.Text = "% = " & Format(Amps * NumericUpDown37.Value / 100, "0.0") & " A"
+        Label17.Text = "% = " & Format(Amps * NumericUpDown16.Value / 100, "0.0") & " A"
+        Label108.Text = "% = " & Format(Amps * NumericUpDown49.Value / 100, "0.0") & " A"
+        Label140.Text = "% = " & Format(Amps * NumericUpDown62.Value / 100, "0.0") & " A"
+        Label135.Text = "rpm (" & Max_RPM & ")"
+    End Sub
+
+End Class
