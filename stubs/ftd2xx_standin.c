@@ -17,6 +17,7 @@
  *     231..232 current limit in A, UInt16 LE (150)       -> MStatus(Zone).I
  *     233..236 trace depth in samples, Int32 LE (4096)   -> MStatus(Zone).Flash_Address_max
  *     237..244 type, ASCII zero-padded ("SLRi")          -> MStatus(Zone).Type
+ *   The rest of the image starts zeroed but for a few plausible parameters (reset_device).
  *   9C replies data[i] = mem[255-i], 9E replies data[i] = mem[127-i] (L = 0x83).
  *   5A writes mem[0..127], 58 writes mem[128..207] and 16 bytes of Parameterfile to mem[208..223].
  * - S 01 (L=4): reply L=5, byte 3 = option bits, byte 4 = option bits 2. Both 0 unless a test
@@ -120,6 +121,14 @@ static void reset_device(void)
     wr16(mem + 231, 150);
     wr32(mem + 233, 4096);
     memcpy(mem + 237, "SLRi", 4);
+    /* a plausible parameter image (a zeroed one has no current range, ramps or ke): current range
+       150.0 A (36/37), ramps 10 (62, 63), max speed 10000 rpm (146/147/184), 4 pole pairs (20),
+       ke 0.01 Vs (Single at 44) */
+    wr16(mem + 36, 1500);
+    mem[62] = mem[63] = 10;
+    wr16(mem + 146, 10000);
+    mem[20] = 4;
+    { float ke = 0.01f; memcpy(mem + 44, &ke, 4); }
     memset(password, 0, sizeof password);
     cal[0] = cal[1] = 1.0f;
     j_cw = j_ccw = J_SPD_MAX;
