@@ -660,7 +660,7 @@ Partial Class Parameter_SLR
     ' ---------------------------------------------------------------------------------------
 
     ''' <summary>
-    ''' The labels beside the percentage fields show what they mean in amps and rpm.
+    ''' The labels beside the current percentages show what they mean in amps.
     ''' </summary>
     Private Sub SLR_label_sync()
         Label53.Text = "% = " & Format(Amps * NumericUpDown36.Value / 100, "0.0") & " A"
@@ -669,7 +669,6 @@ Partial Class Parameter_SLR
         Label17.Text = "% = " & Format(Amps * NumericUpDown16.Value / 100, "0.0") & " A"
         Label108.Text = "% = " & Format(Amps * NumericUpDown49.Value / 100, "0.0") & " A"
         Label140.Text = "% = " & Format(Amps * NumericUpDown62.Value / 100, "0.0") & " A"
-        Label135.Text = "rpm (" & Max_RPM & ")"
     End Sub
 
 End Class
