@@ -92,7 +92,8 @@ Public Class RPMlimTests
             GetType(WelbeDor.RPMlim_kurve).GetMethod("MyContextMenuBuilder", BindingFlags.NonPublic Or BindingFlags.Instance).
                 Invoke(Maps, New Object() {Maps.zg1, Menü, Point.Empty, ZedGraphControl.ContextMenuObjectState.Background})
             Dim AP = Menü.Items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text = WelbeDor.My.Resources.Resource1.TrackArbeitspunkt)
-            AP.PerformClick()
+            ' (the mode is kept in the settings from the last close: switch it on, not off)
+            If Not AP.Checked Then AP.PerformClick()
 
             ' space adds the live operating point, twice
             Dim Taste = GetType(WelbeDor.RPMlim_kurve).GetMethod("ProcessKeyPreview", BindingFlags.NonPublic Or BindingFlags.Instance)
