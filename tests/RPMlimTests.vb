@@ -21,12 +21,12 @@ Public Class RPMlimTests
     End Sub
 
     ' Start the program, put a motor into the parameter image it holds (4 pole pairs, ke 0.01 Vs,
-    ' R 20 mOhm, Lq = Ld = 100 µH, 48 V) and open the maps from the menu.
+    ' R 20 mOhm, Lq = Ld = 100 µH, 48 V over-voltage start) and open the maps from the menu.
     Private Shared Function Maps_öffnen() As WelbeDor.RPMlim_kurve
         MyProject.Forms.Form1.Show()
         Application.DoEvents()
         Dim RD As Byte() = MyProject.Forms.LORMETRO.RD_Data
-        RD(2) = 480 And &HFF : RD(3) = 480 >> 8
+        BitConverter.GetBytes(48.0F).CopyTo(RD, 140)
         RD(20) = 4
         BitConverter.GetBytes(0.01F).CopyTo(RD, 44)
         BitConverter.GetBytes(0.0001F).CopyTo(RD, 112)

@@ -156,7 +156,8 @@ Partial Public Class RPMlim_kurve
     End Function
 
     ''' <summary>
-    ''' Reglerstrom und maximale Drehzahl (Regler, J-Maxima), Motorkonstanten aus dem Parameterbild.
+    ''' Reglerstrom und maximale Drehzahl (Regler, J-Maxima), Motorkonstanten aus dem Parameterbild
+    ''' (Byte-Stellen wie in Parameter_SLR.Vars_aus_EEPROM_SLR).
     ''' </summary>
     Private Sub Motorkonstanten_laden()
         Dim TXBuffer(256) As Byte
@@ -172,7 +173,8 @@ Partial Public Class RPMlim_kurve
         If CheckBox4.Checked Then I_Regler_max = I_Regler_max_org Else I_Regler_max = 100000
         I_Regler_max2 = I_Regler_max * I_Regler_max
 
-        A_Konst_P.UZK_a = (LORMETRO.RD_Data(2) + LORMETRO.RD_Data(3) * 256) / 10
+        ' Spannung: Beginn der Überspannungsbegrenzung (Parameter_SLR NumericUpDown24)
+        A_Konst_P.UZK_a = LORMETRO.Byte_to_dec(LORMETRO.RD_Data, 140)
         A_Konst_P.R = LORMETRO.Byte_to_dec(LORMETRO.RD_Data, 124)
         A_Konst_P.Lq = LORMETRO.Byte_to_dec(LORMETRO.RD_Data, 112)
         A_Konst_P.Ld = LORMETRO.Byte_to_dec(LORMETRO.RD_Data, 116)
