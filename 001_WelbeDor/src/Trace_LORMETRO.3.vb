@@ -219,6 +219,11 @@ Partial Public Class Trace_LORMETRO
 
             e = e + 1
         End While
+        ' A file without a -5 line gets it right after the -7 line.
+        If s_End2 = 0 Then
+            s_Start2 = s_End1
+            s_End2 = s_End1
+        End If
 
         If s_Start1 > 0 Then
             trace.Write(s0, 0, s_Start1)
