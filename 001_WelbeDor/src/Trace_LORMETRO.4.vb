@@ -337,6 +337,21 @@ Partial Public Class Trace_LORMETRO
     End Sub
 
     ''' <summary>
+    ''' The window's place for Form1_Load: size and position only from the Normal state, a
+    ''' minimized window keeps the last state.
+    ''' </summary>
+    Private Sub Trace_LORMETRO_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If Me.WindowState = FormWindowState.Normal Then
+            My.Settings.grafik_LORMETRO_size = Me.Size
+            My.Settings.grafik_LORMETRO_position = Me.Location
+        End If
+        If Me.WindowState <> FormWindowState.Minimized Then
+            My.Settings.grafik_LORMETRO_state = Me.WindowState
+        End If
+        My.Settings.Save()
+    End Sub
+
+    ''' <summary>
     ''' Timer2 reads the mouse position for the readout in Label11 and for dragging a cursor.
     ''' </summary>
     Private Function Zg1_MouseMoveEvent(ByVal sender As ZedGraphControl, ByVal e As MouseEventArgs) As Boolean Handles zg1.MouseMoveEvent
