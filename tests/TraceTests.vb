@@ -231,6 +231,52 @@ Public Class TraceTests
     End Sub
 
     <Fact>
+    Public Sub MUX_OK_sends_the_setup_and_erases_the_trace_memory()
+        Warten(500)
+        Dim Vorher As Integer = Samples_im_Gerät()
+        Haupt.MUXToolStripMenuItem.PerformClick()
+        Dim Mux As WelbeDor.Trace_SLR_MUX = MyProject.Forms.Trace_SLR_MUX
+        Assert.True(Mux.Visible)
+        Assert.Equal(Haupt.Trace_Mux_SLR.Spur7(3), Mux.ComboBox60.SelectedIndex)
+        Try
+            Mux.ComboBox72.SelectedIndex = 6
+            Mux.ComboBox10.SelectedIndex = 4
+            Mux.NumericUpDown19.Value = 300
+            Mux.CheckBox8.Checked = True
+            Mux.Button1.PerformClick()
+
+            Assert.True(Mux.IsDisposed)
+            Assert.Equal(New Byte() {6, 6, 6, 6, 6, 6, 6, 6}, Haupt.Trace_Mux_SLR.Spur7)
+            Assert.Equal(4, Haupt.Trace_Mux_SLR.Spur1(1))
+            Assert.Equal(3, Haupt.Traceintervall)
+            Assert.True(Haupt.Ringbuffer)
+            Assert.True(Samples_im_Gerät() < Vorher)
+            ' What the stand-in keeps: C with byte 3 = 0 answers it at 4-69.
+            Dim TX(256) As Byte
+            Dim RX(256) As Byte
+            TX(1) = 70
+            Haupt.LORMETRO_DLL.Com_C(TX, RX)
+            Assert.Equal(New Byte() {6, 6, 6, 6, 6, 6, 6, 6}, RX.Skip(4 + 56).Take(8).ToArray())
+            Assert.Equal(4, RX(4 + 9))
+            Assert.Equal(3, RX(68))
+            Assert.Equal(1, RX(69))
+
+            Haupt.MUXToolStripMenuItem.PerformClick()
+            Mux = MyProject.Forms.Trace_SLR_MUX
+            Assert.Equal(6, Mux.ComboBox64.SelectedIndex)
+            Assert.Equal(4, Mux.ComboBox10.SelectedIndex)
+            Assert.Equal(300D, Mux.NumericUpDown19.Value)
+            Assert.True(Mux.CheckBox8.Checked)
+        Finally
+            ' Back to the defaults for the other tests.
+            Mux.Button6.PerformClick()
+            Mux.NumericUpDown19.Value = 100
+            Mux.CheckBox8.Checked = False
+            Mux.Button1.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Empty_selections_leave_everything_as_it_was()
         ' A cancelled file dialog opens no trace window.
         Using New Dateidialog(Nothing)
@@ -240,6 +286,19 @@ Public Class TraceTests
             Haupt.ÖffnenToolStripMenuItem.PerformClick()
         End Using
         Assert.False(Application.OpenForms.OfType(Of WelbeDor.Trace_LORMETRO)().Any())
+
+        ' A channel box without a selection stops OK before anything is sent or erased.
+        Warten(300)
+        Dim Vorher As Integer = Samples_im_Gerät()
+        Dim Intervall As Byte = Haupt.Traceintervall
+        Haupt.MUXToolStripMenuItem.PerformClick()
+        Dim Mux As WelbeDor.Trace_SLR_MUX = MyProject.Forms.Trace_SLR_MUX
+        Mux.NumericUpDown19.Value = 500
+        Mux.ComboBox5.SelectedIndex = -1
+        Assert.Throws(Of OverflowException)(Sub() Mux.Button1.PerformClick())
+        Assert.True(Mux.Visible)
+        Assert.Equal(Intervall, Haupt.Traceintervall)
+        Assert.True(Samples_im_Gerät() >= Vorher)
     End Sub
 
 End Class

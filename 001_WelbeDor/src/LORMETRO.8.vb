@@ -47,4 +47,11 @@ Partial Public Class LORMETRO
         End If
     End Sub
 
+    ''' <summary>
+    ''' Tracespeicher › MUX: the trace MUX setup.
+    ''' </summary>
+    Private Sub MUXToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MUXToolStripMenuItem.Click
+        Trace_SLR_MUX.Show()
+    End Sub
+
 End Class
