@@ -290,166 +290,64 @@ Partial Public Class Profilneu
     ' min gewählter Punkt 16, Vorgänger 17, Nachfolger 15; Generator min 13, 14, 11. Generatorströme
     ' stehen positiv im Array und negativ in yy und den Rückfallwerten.
 
-    Private Sub NumericUpDown16_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown16.ValueChanged
+    ''' <summary>
+    ''' Der Strom eines Punkts einer Minimalkurve: Punkt gewählter Punkt + Versatz von Profil erhält
+    ''' den Wert von Feld, die Drehzahl steht in Drehzahl_Feld. Schneidet die Kurve danach ihre
+    ''' Maximalkurve, fällt Feld auf den zuletzt angenommenen Punkt (x_alt, y_alt) zurück.
+    ''' Vorzeichen ist -1 für die Generatorkurve.
+    ''' </summary>
+    Private Sub Strom_min_setzen(ByVal Feld As NumericUpDown, ByRef Rundung As Short, ByVal Drehzahl_Feld As NumericUpDown,
+                                 ByVal Versatz As Integer, ByVal Profil() As UInt16, ByRef Kurve_min() As UInt32,
+                                 ByVal Kurve_max() As UInt32, ByVal Vorzeichen As Short, ByRef x_alt As Short, ByRef y_alt As Short)
         If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            av = NumericUpDown16.Value * 255 / 100
-            NumericUpDown16.Value = (av * 100) / 255
+            Rundung = Feld.Value * 255 / 100
+            Feld.Value = (Rundung * 100) / 255
             If marker = 0 Then
-                xx = NumericUpDown4.Value * 255 / 100
-                yy = NumericUpDown16.Value * 255 / 100
-                Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) = (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) + (NumericUpDown16.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                    xx = aw
-                    yy = ax
-                    NumericUpDown16.Value = (yy * 100) / 255
+                xx = Drehzahl_Feld.Value * 255 / 100
+                yy = Vorzeichen * CShort(Feld.Value * 255 / 100)
+                Profil(NumericUpDown7.Value + Versatz) = (Profil(NumericUpDown7.Value + Versatz) And &HFF00) + (Feld.Value * 255 / 100)
+                Erzeuge_Profilkurve_255(Profil, Kurve_min)
+                If Vergleiche_Listen_Schnittpunkt(Kurve_min, Kurve_max) Then
+                    xx = x_alt
+                    yy = y_alt
+                    Feld.Value = (Vorzeichen * yy * 100) / 255
                 Else
-                    aw = xx
-                    ax = yy
+                    x_alt = xx
+                    y_alt = yy
                 End If
-                If Not isDragPoint Then Grafik_aktualisieren = True
+                ' Beim Ziehen des gewählten Punkts zeichnet das Ziehen selbst neu.
+                If Versatz <> 0 Or Not isDragPoint Then Grafik_aktualisieren = True
             Else
-                aw = NumericUpDown4.Value * 255 / 100
-                ax = NumericUpDown16.Value * 255 / 100
+                x_alt = Drehzahl_Feld.Value * 255 / 100
+                y_alt = Vorzeichen * CShort(Feld.Value * 255 / 100)
             End If
             Signalkurve_prüfen()
             Endpunkte_prüfen()
         End If
+    End Sub
+
+    Private Sub NumericUpDown16_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown16.ValueChanged
+        Strom_min_setzen(NumericUpDown16, av, NumericUpDown4, 0, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, aw, ax)
     End Sub
 
     Private Sub NumericUpDown17_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown17.ValueChanged
-        If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            ay = NumericUpDown17.Value * 255 / 100
-            NumericUpDown17.Value = (ay * 100) / 255
-            If marker = 0 Then
-                xx = NumericUpDown1.Value * 255 / 100
-                yy = NumericUpDown17.Value * 255 / 100
-                Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 1) And &HFF00) + (NumericUpDown17.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                    xx = az
-                    yy = ba
-                    NumericUpDown17.Value = (yy * 100) / 255
-                Else
-                    az = xx
-                    ba = yy
-                End If
-                Grafik_aktualisieren = True
-            Else
-                az = NumericUpDown1.Value * 255 / 100
-                ba = NumericUpDown17.Value * 255 / 100
-            End If
-            Signalkurve_prüfen()
-            Endpunkte_prüfen()
-        End If
+        Strom_min_setzen(NumericUpDown17, ay, NumericUpDown1, -1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, az, ba)
     End Sub
 
     Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown15.ValueChanged
-        If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            bb = NumericUpDown15.Value * 255 / 100
-            NumericUpDown15.Value = (bb * 100) / 255
-            If marker = 0 Then
-                xx = NumericUpDown6.Value * 255 / 100
-                yy = NumericUpDown15.Value * 255 / 100
-                Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 1) And &HFF00) + (NumericUpDown15.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                    xx = bc
-                    yy = bd
-                    NumericUpDown15.Value = (yy * 100) / 255
-                Else
-                    bc = xx
-                    bd = yy
-                End If
-                Grafik_aktualisieren = True
-            Else
-                bc = NumericUpDown6.Value * 255 / 100
-                bd = NumericUpDown15.Value * 255 / 100
-            End If
-            Signalkurve_prüfen()
-            Endpunkte_prüfen()
-        End If
+        Strom_min_setzen(NumericUpDown15, bb, NumericUpDown6, 1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, bc, bd)
     End Sub
 
     Private Sub NumericUpDown13_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown13.ValueChanged
-        If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            be = NumericUpDown13.Value * 255 / 100
-            NumericUpDown13.Value = (be * 100) / 255
-            If marker = 0 Then
-                xx = NumericUpDown4.Value * 255 / 100
-                yy = -CShort(NumericUpDown13.Value * 255 / 100)
-                Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) = (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) + (NumericUpDown13.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = bf
-                    yy = bg
-                    NumericUpDown13.Value = (-yy * 100) / 255
-                Else
-                    bf = xx
-                    bg = yy
-                End If
-                If Not isDragPoint Then Grafik_aktualisieren = True
-            Else
-                bf = NumericUpDown4.Value * 255 / 100
-                bg = -CShort(NumericUpDown13.Value * 255 / 100)
-            End If
-            Signalkurve_prüfen()
-            Endpunkte_prüfen()
-        End If
+        Strom_min_setzen(NumericUpDown13, be, NumericUpDown4, 0, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bf, bg)
     End Sub
 
     Private Sub NumericUpDown14_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown14.ValueChanged
-        If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            bh = NumericUpDown14.Value * 255 / 100
-            NumericUpDown14.Value = (bh * 100) / 255
-            If marker = 0 Then
-                xx = NumericUpDown1.Value * 255 / 100
-                yy = -CShort(NumericUpDown14.Value * 255 / 100)
-                Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 1) And &HFF00) + (NumericUpDown14.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = bi
-                    yy = bj
-                    NumericUpDown14.Value = (-yy * 100) / 255
-                Else
-                    bi = xx
-                    bj = yy
-                End If
-                Grafik_aktualisieren = True
-            Else
-                bi = NumericUpDown1.Value * 255 / 100
-                bj = -CShort(NumericUpDown14.Value * 255 / 100)
-            End If
-            Signalkurve_prüfen()
-            Endpunkte_prüfen()
-        End If
+        Strom_min_setzen(NumericUpDown14, bh, NumericUpDown1, -1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bi, bj)
     End Sub
 
     Private Sub NumericUpDown11_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown11.ValueChanged
-        If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
-            bk = NumericUpDown11.Value * 255 / 100
-            NumericUpDown11.Value = (bk * 100) / 255
-            If marker = 0 Then
-                xx = NumericUpDown6.Value * 255 / 100
-                yy = -CShort(NumericUpDown11.Value * 255 / 100)
-                Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 1) And &HFF00) + (NumericUpDown11.Value * 255 / 100)
-                Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
-                If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = bl
-                    yy = bm
-                    NumericUpDown11.Value = (-yy * 100) / 255
-                Else
-                    bl = xx
-                    bm = yy
-                End If
-                Grafik_aktualisieren = True
-            Else
-                bl = NumericUpDown6.Value * 255 / 100
-                bm = -CShort(NumericUpDown11.Value * 255 / 100)
-            End If
-            Signalkurve_prüfen()
-            Endpunkte_prüfen()
-        End If
+        Strom_min_setzen(NumericUpDown11, bk, NumericUpDown6, 1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bl, bm)
     End Sub
 
 #End Region
