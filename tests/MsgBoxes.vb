@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-
 ''' <summary>
 ''' Answers the program's message boxes during a test: while it is active, a timer on the test's
 ''' thread closes every open message box with the given answer and keeps its text.

@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
 Imports WelbeDor.My
