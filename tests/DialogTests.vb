@@ -2,55 +2,6 @@ Imports LORMETROCom
 Imports WelbeDor.My
 
 ''' <summary>
-''' Answers one modal dialog (InputBox, FolderBrowserDialog, OpenFileDialog) that the program opens
-''' during the block: a timer on the test's thread finds the open form that fits and hands it to
-''' the given action.
-''' </summary>
-Friend Class Dialog
-    Implements IDisposable
-
-    Private ReadOnly Passt As Func(Of Form, Boolean)
-    Private ReadOnly Antwort As Action(Of Form)
-    Public Beantwortet As Boolean
-    Private WithEvents Ticker As New Timer With {.Interval = 100}
-
-    Public Sub New(ByVal passt As Func(Of Form, Boolean), ByVal antwort As Action(Of Form))
-        Me.Passt = passt
-        Me.Antwort = antwort
-        Ticker.Start()
-    End Sub
-
-    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-            ' Answered again at each tick while it stays open (a dialog may still be setting
-            ' itself up when it is first seen).
-            If f.Visible AndAlso Passt(f) Then
-                Beantwortet = True
-                Antwort(f)
-            End If
-        Next
-    End Sub
-
-    Public Shared Function Alle(ByVal c As System.Windows.Forms.Control) As IEnumerable(Of System.Windows.Forms.Control)
-        Dim Liste As New List(Of System.Windows.Forms.Control)
-        For Each k As System.Windows.Forms.Control In c.Controls
-            Liste.Add(k)
-            Liste.AddRange(Alle(k))
-        Next
-        Return Liste
-    End Function
-
-    Public Shared Sub Klick(ByVal f As Form, ByVal ParamArray Texte() As String)
-        Alle(f).OfType(Of Button)().First(Function(b) Texte.Contains(b.Text.Replace("&", ""))).PerformClick()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ticker.Stop()
-        Ticker.Dispose()
-    End Sub
-End Class
-
-''' <summary>
 ''' The main window's Extras and Hilfe › Options items and the small dialogs, from the program's
 ''' start against the stand-in device (a fresh device for every test).
 ''' </summary>

@@ -58,36 +58,18 @@ Public Class TraceTests
     ''' Answers the next file dialog with the file given (typed into its name box, then its
     ''' Save/Open button), or with Cancel for Nothing.
     ''' </summary>
-    Private Class Dateidialog
-        Implements IDisposable
-        Private WithEvents Ticker As New Timer With {.Interval = 50}
-        Private ReadOnly Datei As String
-
-        Public Sub New(ByVal Datei As String)
-            Me.Datei = Datei
-            Ticker.Start()
-        End Sub
-
-        Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-            For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                If f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm" Then
-                    Ticker.Stop()
-                    Dim Knöpfe = f.Controls.OfType(Of Button)()
-                    If Datei Is Nothing Then
-                        Knöpfe.First(Function(b) b.Text = "Cancel").PerformClick()
-                    Else
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Datei
-                        Knöpfe.First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
-                    End If
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Stop()
-            Ticker.Dispose()
-        End Sub
-    End Class
+    Private Shared Function Dateidialog(ByVal Datei As String) As Dialog
+        Return New Dialog(Function(f) f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm",
+                          Sub(f)
+                              Dim Knöpfe = f.Controls.OfType(Of Button)()
+                              If Datei Is Nothing Then
+                                  Knöpfe.First(Function(b) b.Text = "Cancel").PerformClick()
+                              Else
+                                  f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Datei
+                                  Knöpfe.First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                              End If
+                          End Sub)
+    End Function
 
     ''' <summary>
     ''' The labelled curves of the trace window with their points.
@@ -114,14 +96,14 @@ Public Class TraceTests
 
     Private Function Speichern_als(ByVal Name As String) As String
         Dim Datei As String = IO.Path.Combine(Ordner, Name)
-        Using New Dateidialog(Datei)
+        Using Dateidialog(Datei)
             Haupt.SpeichernAlsToolStripMenuItem.PerformClick()
         End Using
         Return Datei
     End Function
 
     Private Sub Öffnen(ByVal Datei As String)
-        Using New Dateidialog(Datei)
+        Using Dateidialog(Datei)
             Haupt.ÖffnenToolStripMenuItem.PerformClick()
         End Using
     End Sub
@@ -279,10 +261,10 @@ Public Class TraceTests
     <Fact>
     Public Sub Empty_selections_leave_everything_as_it_was()
         ' A cancelled file dialog opens no trace window.
-        Using New Dateidialog(Nothing)
+        Using Dateidialog(Nothing)
             Haupt.SpeichernAlsToolStripMenuItem.PerformClick()
         End Using
-        Using New Dateidialog(Nothing)
+        Using Dateidialog(Nothing)
             Haupt.ÖffnenToolStripMenuItem.PerformClick()
         End Using
         Assert.False(Application.OpenForms.OfType(Of WelbeDor.Trace_LORMETRO)().Any())
