@@ -27,16 +27,17 @@ Partial Public Class LORMETRO
     ''' from it at the next start.
     ''' </summary>
     Private Sub DeutschToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeutschToolStripMenuItem.Click
-        My.Settings.Sprache = 0
-        My.Settings.Save()
-        LORMETRO_DLL.SpracheWählen(0)
-        MsgBox(My.Resources.Resource1.WelbeDorbitteneustarten, MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground)
+        Sprache_setzen(0)
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click
-        My.Settings.Sprache = 1
+        Sprache_setzen(1)
+    End Sub
+
+    Private Sub Sprache_setzen(ByVal Sprache As Byte)
+        My.Settings.Sprache = Sprache
         My.Settings.Save()
-        LORMETRO_DLL.SpracheWählen(1)
+        LORMETRO_DLL.SpracheWählen(Sprache)
         MsgBox(My.Resources.Resource1.WelbeDorbitteneustarten, MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground)
     End Sub
 
