@@ -123,12 +123,16 @@ static void reset_device(void)
     memcpy(mem + 237, "SLRi", 4);
     /* a plausible parameter image (a zeroed one has no current range, ramps or ke): current range
        150.0 A (36/37), ramps 10 (62, 63), max speed 10000 rpm (146/147/184), 4 pole pairs (20),
-       ke 0.01 Vs (Single at 44) */
+       ke 0.01 Vs (Single at 44), Lq = Ld = 50 uH (Singles at 112, 116), R 10 mOhm (Single at 124),
+       over-voltage start 60 V (Single at 140) */
     wr16(mem + 36, 1500);
     mem[62] = mem[63] = 10;
     wr16(mem + 146, 10000);
     mem[20] = 4;
     { float ke = 0.01f; memcpy(mem + 44, &ke, 4); }
+    { float l = 50e-6f; memcpy(mem + 112, &l, 4); memcpy(mem + 116, &l, 4); }
+    { float r = 0.01f; memcpy(mem + 124, &r, 4); }
+    { float u = 60.0f; memcpy(mem + 140, &u, 4); }
     memset(password, 0, sizeof password);
     cal[0] = cal[1] = 1.0f;
     j_cw = j_ccw = J_SPD_MAX;
