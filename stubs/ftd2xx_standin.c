@@ -36,8 +36,8 @@
  * - C (43): L=70 with byte 3 <> 0 keeps the trace MUX configuration (bytes 4-67 Spur0..7, 68
  *   Traceintervall, 69 ring buffer) and echoes it; byte 3 = 0 answers with what it keeps.
  *   A cyclic C (L=3) is echoed.
- * - Trace memory: one sample per Traceintervall x 10 ms since the last erase (ring buffer: wraps
- *   at the depth, else stops full); a sample is 10 Int16 LE: RPM, RPMref, Iq*10, Udc*10, T1*10,
+ * - Trace memory: one sample per trace interval (byte 1..100: x 100 ms, above: 200 - byte ms)
+ *   since the last erase (ring buffer: wraps at the depth, else stops full); a sample is 10 Int16 LE: RPM, RPMref, Iq*10, Udc*10, T1*10,
  *   T2*10, Iqref*10, Id*10, servo signal, debug. F 00: L=7, bytes 3-6 = samples held, read
  *   pointer to the oldest. F 01: L = 3 + 20k, next k <= 6 samples. F FF 00 (L=5): erase, echo.
  * - G (47) block: L=0x83, motor pairs at 3..66, generator pairs 67..130 (rpm, I), list ends at
@@ -165,7 +165,8 @@ static double live_amps(double t) { return 20 + 10 * sin(t * 1.3); }
 static void trace_record(void)
 {
     int interval = mux_cfg[64] ? mux_cfg[64] : 1;
-    double step = interval * 0.01, t = now();
+    /* the program's encoding (Trace_SLR_MUX): 1..100 = that many 100 ms, above = 200 - byte ms */
+    double step = (interval <= 100 ? interval * 100 : 200 - interval) * 0.001, t = now();
     int depth = trace_depth(), ring = mux_cfg[65];
     int n = 0;
     while (t_last + step <= t && n < depth) {

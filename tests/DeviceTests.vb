@@ -109,11 +109,11 @@ Public Class DeviceTests
         Threading.Thread.Sleep(300)
         Dll.COM_F(0, RX)
         Dim Vorher = BitConverter.ToUInt32(RX, 3)
-        Assert.True(Vorher >= 20)
+        Assert.True(Vorher >= 2)               ' one sample per 100 ms at the first interval
         Dll.TagF_löschen()
         Dll.COM_F(0, RX)
         Assert.Equal(CByte(&H46), RX(2))
-        Assert.True(BitConverter.ToUInt32(RX, 3) < 5)
+        Assert.True(BitConverter.ToUInt32(RX, 3) < 2)
     End Sub
 
     <Fact>
