@@ -38,8 +38,9 @@
  *   A cyclic C (L=3) is echoed.
  * - Trace memory: one sample per trace interval (byte 1..100: x 100 ms, above: 200 - byte ms)
  *   since the last erase (ring buffer: wraps at the depth, else stops full); a sample is 10 Int16
- *   LE: RPM, RPMref, Iq*10, Udc*10, T1*10, T2*10, Iqref*10, Id*10, servo signal, debug. F 00: L=7, bytes 3-6 = samples held, read
- *   pointer to the oldest. F 01: L = 3 + 20k, next k <= 6 samples. F FF 00 (L=5): erase, echo.
+ *   LE: RPM, RPMref, Iq*10, Udc*10, T1*10, T2*10, Iqref*10, Id*10, servo signal, debug.
+ *   F 00: L=7, bytes 3-6 = samples held, read pointer to the oldest. F 01: L = 3 + 20k, next
+ *   k <= 6 samples. F FF 00 (L=5): erase, echo.
  * - G (47) block: L=0x83, motor pairs at 3..66, generator pairs 67..130 (rpm, I), list ends at
  *   rpm FF; blocks 36 and 37 hold the current profile. G with L=0x84 (block at 3, 128 bytes at
  *   4..131) keeps a new profile for that block.
