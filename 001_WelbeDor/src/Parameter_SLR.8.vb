@@ -167,8 +167,9 @@ Partial Class Parameter_SLR
         LORMETRO.T1_Tick = 0
         LORMETRO.LORMETRO_DLL.COM_Decodieren(SLCdata)
 
-        ' The identity bytes of the decoded image (as LORMETRO.Verbinden reads them: 230 Projekt, 237.. Type) must
-        ' match this controller, its version bytes (190/191) must not be newer than its firmware.
+        ' The identity bytes of the decoded image (as LORMETRO.Verbinden reads them: 230 Projekt,
+        ' 237.. Type) must match this controller, its version bytes (190/191) must not be newer
+        ' than its firmware.
         Dim Typ As String = ""
         For i = 237 To 244
             If SLCdata(i) = 0 Then Exit For
