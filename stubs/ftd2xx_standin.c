@@ -17,7 +17,11 @@
  *     231..232 current limit in A, UInt16 LE (150)       -> MStatus(Zone).I
  *     233..236 trace depth in samples, Int32 LE (4096)   -> MStatus(Zone).Flash_Address_max
  *     237..244 type, ASCII zero-padded ("SLRi")          -> MStatus(Zone).Type
- *   The rest of the image starts zeroed but for a few plausible parameters (reset_device).
+ *   The rest of the image starts zeroed but for plausible parameters that a real controller
+ *   holds (reset_device): current range, ramps, max speed, motor constants, the base speeds and
+ *   the user limits (136/137, 144/145, 158/159, 164/165, 168/169, 172/173, so the full parameter
+ *   screen can show the limits as percentages), the parameter version (190/191) and the battery
+ *   thresholds that this version reads.
  *   9C replies data[i] = mem[255-i], 9E replies data[i] = mem[127-i] (L = 0x83).
  *   5A writes mem[0..127], 58 writes mem[128..207] and 16 bytes of Parameterfile to mem[208..223].
  * - S 01 (L=4): reply L=5, byte 3 = option bits, byte 4 = option bits 2. Both 0 unless a test
@@ -125,8 +129,16 @@ static void reset_device(void)
     /* a plausible parameter image (a zeroed one has no current range, ramps or ke): current range
        150.0 A (36/37), ramps 10 (62, 63), max speed 10000 rpm (146/147/184), 4 pole pairs (20),
        ke 0.01 Vs (Single at 44), Lq = Ld = 50 uH (Singles at 112, 116), R 10 mOhm (Single at 124),
-       over-voltage start 60 V (Single at 140) */
+       over-voltage start 60 V (Single at 140), base speeds 100.0 % (136/137, 144/145) with their
+       limits at 100.0 % (168/169, 172/173), motor current 100 % (158/159) with its limit at 100
+       (164/165), parameter version 880 (BCD, 190/191) and, as that version reads them, the four
+       battery thresholds 50 > 48 > 46 > 44 V (0.01 V at 156, 132, 130, 102); a real controller
+       always holds these */
     wr16(mem + 36, 1500);
+    wr16(mem + 136, 1000); wr16(mem + 144, 1000); wr16(mem + 168, 1000); wr16(mem + 172, 1000);
+    wr16(mem + 158, 100); wr16(mem + 164, 100);
+    mem[190] = 0x80; mem[191] = 0x08;
+    wr16(mem + 156, 5000); wr16(mem + 132, 4800); wr16(mem + 130, 4600); wr16(mem + 102, 4400);
     mem[62] = mem[63] = 10;
     wr16(mem + 146, 10000);
     mem[20] = 4;

@@ -45,10 +45,6 @@ Public Class DialogTests
         Return RX(3) = &HFF
     End Function
 
-    Private Shared Sub Klicken(ByVal c As System.Windows.Forms.Control)
-        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Calibrate_Faktoren(ByVal Dll As LORMETRO_DLL) As Single()
         Dim TX(256) As Byte
         Dim RX(256) As Byte
@@ -73,7 +69,7 @@ Public Class DialogTests
         Haupt.ÜberToolStripMenuItem.PerformClick()
         Assert.True(MyProject.Forms.Info.Visible)
         Assert.Contains("WelbeDor", MyProject.Forms.Info.Label5.Text)
-        Klicken(MyProject.Forms.Info.Label4)
+        Dialog.Klicken(MyProject.Forms.Info.Label4)
         Assert.True(MyProject.Forms.PW_neu.Visible)
         Assert.False(MyProject.Forms.PW.Visible)
     End Sub
@@ -81,7 +77,7 @@ Public Class DialogTests
     <Fact>
     Public Sub PW_neu_changes_the_password_and_refuses_a_wrong_repeat_and_a_wrong_old_one()
         Haupt.ÜberToolStripMenuItem.PerformClick()
-        Klicken(MyProject.Forms.Info.Label4)
+        Dialog.Klicken(MyProject.Forms.Info.Label4)
         Dim F = MyProject.Forms.PW_neu
         Using boxes As New MsgBoxes()
             F.MaskedTextBox2.Text = "neu1"
@@ -99,7 +95,7 @@ Public Class DialogTests
             Assert.True(Passwort_gilt("neu1"))
 
             ' With the password entered, the hidden label opens PW_neu again.
-            Klicken(MyProject.Forms.Info.Label4)
+            Dialog.Klicken(MyProject.Forms.Info.Label4)
             F = MyProject.Forms.PW_neu
             F.MaskedTextBox1.Text = "falsch"
             F.Button1.PerformClick()
@@ -123,7 +119,7 @@ Public Class DialogTests
         Assert.True(Haupt.PW_DA)
         Assert.False(Haupt.PW_richtig)
         Haupt.ÜberToolStripMenuItem.PerformClick()
-        Klicken(MyProject.Forms.Info.Label4)
+        Dialog.Klicken(MyProject.Forms.Info.Label4)
         Dim F = MyProject.Forms.PW
         Assert.True(F.Visible)
         Assert.False(MyProject.Forms.PW_neu.Visible)
@@ -138,7 +134,7 @@ Public Class DialogTests
             Assert.True(F.IsDisposed)
             Assert.False(Haupt.PW_richtig)
 
-            Klicken(MyProject.Forms.Info.Label4)
+            Dialog.Klicken(MyProject.Forms.Info.Label4)
             F = MyProject.Forms.PW
             F.MaskedTextBox1.Text = "geheim"
             F.Button1.PerformClick()

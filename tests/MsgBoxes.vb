@@ -70,6 +70,11 @@ Friend Class Dialog
         Alle(f).OfType(Of Button)().First(Function(b) Texte.Contains(b.Text.Replace("&", ""))).PerformClick()
     End Sub
 
+    ' A click on a control that has no PerformClick (the hidden label of Info).
+    Public Shared Sub Klicken(ByVal c As System.Windows.Forms.Control)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Stop()
         Ticker.Dispose()

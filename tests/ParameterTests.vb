@@ -33,6 +33,17 @@ Public Class ParameterTests
         Return MyProject.Forms.Parameter_SLR
     End Function
 
+    ' The device has the password "x" before the program starts.
+    Private Shared Function Mit_Passwort_starten() As WelbeDor.LORMETRO
+        Dim Dll As New LORMETROCom.LORMETRO_DLL
+        Dll.OpenUSB()
+        Dim TX(256) As Byte
+        Dim RX(256) As Byte
+        TX(11) = Asc("x")
+        Dll.Password_ändern(TX, RX)
+        Return Starten()
+    End Function
+
     ''' <summary>
     ''' What the device holds now (its own read, not the program's RD_Data).
     ''' </summary>
@@ -75,10 +86,47 @@ Public Class ParameterTests
     End Sub
 
     <Fact>
+    Public Sub Edited_fields_of_every_kind_are_written_back_under_the_active_name()
+        Dim Haupt = Starten()
+        Dim Daten = Gerät(Haupt)
+        Dim Name = Text.Encoding.ASCII.GetBytes("Motor_B".PadRight(17, Chr(0)))
+        Haupt.LORMETRO_DLL.COM_Z_SLR(Daten, Name)
+        Dim P = Parameter_öffnen(Haupt)
+        P.NumericUpDown31.Value = 25               ' Bremsrate, byte 63
+        P.NumericUpDown33.Value = 80               ' max. rechts, 136/137 in 0.1
+        P.NumericUpDown55.Value = 5                ' Polpaare, byte 20: rpm/V follows
+        Dim rpmV = 30 * Math.Sqrt(2) / Math.PI / CDbl(P.NumericUpDown54.Value) / 5 / Math.Sqrt(6)
+        Assert.Equal(rpmV, CDbl(P.NumericUpDown56.Value), 1)
+        P.CheckBox7.Checked = Not P.CheckBox7.Checked   ' Option 1, byte 23 bit 7
+        Dim Option1 = P.CheckBox7.Checked
+        P.ComboBox7.SelectedItem = "LoadControl"   ' Ausgang 1, low nibble of 28
+        P.NumericUpDown51.Value = 20               ' R in mΩ: the value in Ω follows
+        Assert.Equal(0.02D, P.NumericUpDown47.Value)
+        P.NumericUpDown72.Value = 2                ' Faktor Ki: the four are written together
+        P.Button1.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("Motor_B", Text.Encoding.ASCII.GetString(Gerät(Haupt), 208, 7))
+
+        P = Parameter_öffnen(Haupt)
+        Assert.Contains("Motor_B", P.Label7.Text)
+        Assert.Equal(25D, P.NumericUpDown31.Value)
+        Assert.Equal(80D, P.NumericUpDown33.Value)
+        Assert.Equal(5D, P.NumericUpDown55.Value)
+        Assert.Equal(rpmV, CDbl(P.NumericUpDown56.Value), 1)
+        Assert.Equal(Option1, P.CheckBox7.Checked)
+        Assert.Equal("LoadControl", P.ComboBox7.SelectedItem)
+        Assert.Equal(0.02, CDbl(P.NumericUpDown47.Value), 5)
+        Assert.Equal(1D, P.NumericUpDown71.Value)
+        Assert.Equal(2D, P.NumericUpDown72.Value)
+    End Sub
+
+    <Fact>
     Public Sub Parameters_are_saved_to_a_file_and_opened_again()
         Dim Haupt = Starten()
         Dim P = Parameter_öffnen(Haupt)
         P.NumericUpDown64.Value = 8000
+        P.NumericUpDown32.Value = 20
+        P.ComboBox15.SelectedItem = "ERROR"
         Dim Datei = Path.Combine(Path.GetTempPath(), "Motor_A.slc")
         P.Parameter_speichern(Datei)
         Dim Inhalt = File.ReadAllBytes(Datei)
@@ -88,8 +136,12 @@ Public Class ParameterTests
         Assert.Equal("Motor_A", Text.Encoding.ASCII.GetString(Haupt.Parameterfile, 0, 7))
 
         P.NumericUpDown64.Value = 5000
+        P.NumericUpDown32.Value = 30
+        P.ComboBox15.SelectedItem = "Motor Fan"
         P.Parameter_laden(Datei)
         Assert.Equal(8000D, P.NumericUpDown64.Value)
+        Assert.Equal(20D, P.NumericUpDown32.Value)
+        Assert.Equal("ERROR", P.ComboBox15.SelectedItem)
         Assert.Contains("Motor_A", P.Label7.Text)
         ' Written, the name goes with the parameters into the device (208..223).
         P.Button1.PerformClick()
@@ -132,13 +184,7 @@ Public Class ParameterTests
 
     <Fact>
     Public Sub User_limits_open_with_a_password_not_given_and_are_written()
-        Dim Dll As New LORMETROCom.LORMETRO_DLL
-        Dll.OpenUSB()
-        Dim TX(256) As Byte
-        Dim RX(256) As Byte
-        TX(11) = Asc("x")
-        Dll.Password_ändern(TX, RX)
-        Dim Haupt = Starten()
+        Dim Haupt = Mit_Passwort_starten()
         Haupt.ParameterToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Dim P2 = MyProject.Forms.Parameter2
@@ -160,6 +206,27 @@ Public Class ParameterTests
     End Sub
 
     <Fact>
+    Public Sub With_the_right_password_the_full_screen_shows_and_writes_the_user_limits()
+        Dim Haupt = Mit_Passwort_starten()
+        Haupt.ÜberToolStripMenuItem.PerformClick()
+        Dialog.Klicken(MyProject.Forms.Info.Label4)
+        MyProject.Forms.PW.MaskedTextBox1.Text = "x"
+        MyProject.Forms.PW.Button1.PerformClick()
+        MyProject.Forms.Info.Close()
+        Assert.True(Haupt.PW_DA And Haupt.PW_richtig)
+        Dim P = Parameter_öffnen(Haupt)
+        Assert.True(P.Visible)
+        Assert.False(MyProject.Forms.Parameter2.Visible)
+        Assert.Equal(100D, P.NumericUpDown29.Value)
+        Assert.Equal(100D, P.NumericUpDown34.Value)
+        ' 50 % of max. rechts (100.0) is 50.0 (168/169 in 0.1)
+        P.NumericUpDown29.Value = 50
+        P.Button1.PerformClick()
+        Assert.Equal(500, Gerät(Haupt)(168) + Gerät(Haupt)(169) * 256)
+        Assert.Equal(50D, Parameter_öffnen(Haupt).NumericUpDown29.Value)
+    End Sub
+
+    <Fact>
     Public Sub Limits_keep_their_order_and_follow_the_current_range()
         Dim Haupt = Starten()
         ' middle point on (14 bit 7) at 3000 rpm (170/171), low point 1000 rpm (16/17)
@@ -175,10 +242,10 @@ Public Class ParameterTests
         Assert.True(P.NumericUpDown62.Value <= 40)
         Assert.Equal(40, Haupt.RD_Data(18) + Haupt.RD_Data(19) * 256)
         ' 50 (n low) never above 17 (n middle)
-        P.NumericUpDown17.Value = 2000
-        P.NumericUpDown50.Value = 2500
-        Assert.Equal(2000D, P.NumericUpDown50.Value)
-        Assert.Equal(2000, Haupt.RD_Data(16) + Haupt.RD_Data(17) * 256)
+        P.NumericUpDown17.Value = 800
+        Assert.Equal(800D, P.NumericUpDown50.Value)
+        Assert.Equal(800, Haupt.RD_Data(16) + Haupt.RD_Data(17) * 256)
+        Assert.Equal(800, Haupt.RD_Data(170) + Haupt.RD_Data(171) * 256)
         P.CheckBox32.Checked = False
         Assert.False(P.NumericUpDown50.Enabled)
         Assert.Equal(CByte(0), CByte(Haupt.RD_Data(14) And &H80))

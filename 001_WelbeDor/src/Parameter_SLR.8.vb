@@ -3,8 +3,9 @@ Imports System.IO
 Partial Class Parameter_SLR
     Inherits System.Windows.Forms.Form
 
-    ' Set while the ke and rpm/V fields update each other, so the pair does not ping-pong.
-    Private ke_sync As Boolean = False
+    ' Set while one field follows another (ke and rpm/V, or one value shown in two units), so the
+    ' pair does not ping-pong.
+    Private Folgefeld As Boolean = False
 
     ''' <summary>
     ''' Restores the window, fills the input-function lists, reads the parameter image from the
@@ -40,6 +41,7 @@ Partial Class Parameter_SLR
         LORMETRO.LORMETRO_DLL.COM_9C(LORMETRO.RD_Data)
         For i = 0 To 15
             Parameterfile_neu(i) = LORMETRO.RD_Data(208 + i)
+            LORMETRO.Parameterfile(i) = Parameterfile_neu(i)
         Next
         Label7.Text = My.Resources.Resource1.aktiveParameter & ": " & Parameterfile_Name(Parameterfile_neu)
 
@@ -265,20 +267,34 @@ Partial Class Parameter_SLR
         LORMETRO.RD_Data(i + 1) = (w >> 8) And &HFF
     End Sub
 
+    ''' <summary>
+    ''' A current in percent, as Vars_aus_EEPROM_SLR reads it: the stored value times Amps_alt / Amps.
+    ''' </summary>
+    Private Sub Strom_schreiben(ByVal i As Integer, ByVal Wert As Decimal)
+        Wort_schreiben(i, Wert * Amps / Amps_alt)
+    End Sub
+
     ' Imid (18/19): the low point may not lie above it.
     Private Sub NumericUpDown49_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown49.ValueChanged
         NumericUpDown62.Maximum = CInt(NumericUpDown49.Value)
         If Not Init_ready Then Return
-        Wort_schreiben(18, NumericUpDown49.Value)
-        Wort_schreiben(24, NumericUpDown62.Value)
+        Strom_schreiben(18, NumericUpDown49.Value)
+        Strom_schreiben(24, NumericUpDown62.Value)
         SLR_label_sync()
     End Sub
 
     ' Ilow (24/25)
     Private Sub NumericUpDown62_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown62.ValueChanged
         If Not Init_ready Then Return
-        Wort_schreiben(24, NumericUpDown62.Value)
+        Strom_schreiben(24, NumericUpDown62.Value)
         SLR_label_sync()
+    End Sub
+
+    ' Vmid (170/171): the low point may not lie above it.
+    Private Sub NumericUpDown17_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown17.ValueChanged
+        NumericUpDown50.Maximum = CInt(NumericUpDown17.Value)
+        If Not Init_ready Then Return
+        Wort_schreiben(170, NumericUpDown17.Value)
     End Sub
 
     ' Vlow (16/17): not above the middle point's rpm.
@@ -289,11 +305,136 @@ Partial Class Parameter_SLR
         SLR_label_sync()
     End Sub
 
-    ' Generator current (40/41); locked by Vars_aus_EEPROM_SLR without the option.
-    Private Sub NumericUpDown38_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown38.ValueChanged
+    ' Motor (158/159), start (160/161), brake (162/163) and generator current (40/41; locked by
+    ' Vars_aus_EEPROM_SLR without the option). The user's torque limit is a share of the motor current.
+    Private Sub Strom_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown36.ValueChanged, NumericUpDown37.ValueChanged, NumericUpDown16.ValueChanged, NumericUpDown38.ValueChanged
         If Not Init_ready Then Return
-        Wort_schreiben(40, NumericUpDown38.Value)
+        Strom_schreiben(158, NumericUpDown36.Value)
+        Strom_schreiben(160, NumericUpDown37.Value)
+        Strom_schreiben(162, NumericUpDown16.Value)
+        Strom_schreiben(40, NumericUpDown38.Value)
+        Benutzergrenzen_schreiben()
         SLR_label_sync()
+    End Sub
+
+    ''' <summary>
+    ''' The user tab, read from the image only with PW_DA: the speed limits (168/169, 172/173) as
+    ''' percentages of max. rechts / links (136/137, 144/145), the current limit (164/165) as a
+    ''' percentage of the motor current.
+    ''' </summary>
+    Private Sub Benutzergrenzen_schreiben()
+        If Not LORMETRO.PW_DA Then Return
+        Wort_schreiben(168, NumericUpDown29.Value * NumericUpDown33.Value / 10)
+        Wort_schreiben(172, NumericUpDown28.Value * NumericUpDown30.Value / 10)
+        Wort_schreiben(164, NumericUpDown34.Value * NumericUpDown36.Value / 100)
+    End Sub
+
+    Private Sub Benutzer_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown29.ValueChanged, NumericUpDown28.ValueChanged, NumericUpDown34.ValueChanged
+        If Not Init_ready Then Return
+        Benutzergrenzen_schreiben()
+    End Sub
+
+    ''' <summary>
+    ''' The other fields that Vars_aus_EEPROM_SLR fills, each into the bytes it is read from with
+    ''' the inverse of its scaling: one byte, 16 bits low byte first, or a Single.
+    ''' </summary>
+    Private Sub Feld_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown32.ValueChanged, NumericUpDown31.ValueChanged, NumericUpDown33.ValueChanged, NumericUpDown30.ValueChanged,
+            NumericUpDown18.ValueChanged, NumericUpDown22.ValueChanged, NumericUpDown20.ValueChanged, NumericUpDown21.ValueChanged, NumericUpDown24.ValueChanged, NumericUpDown23.ValueChanged,
+            NumericUpDown25.ValueChanged, NumericUpDown48.ValueChanged, NumericUpDown45.ValueChanged, NumericUpDown46.ValueChanged, NumericUpDown47.ValueChanged, NumericUpDown51.ValueChanged,
+            NumericUpDown52.ValueChanged, NumericUpDown53.ValueChanged, NumericUpDown57.ValueChanged, NumericUpDown58.ValueChanged, NumericUpDown59.ValueChanged, NumericUpDown68.ValueChanged,
+            NumericUpDown60.ValueChanged, NumericUpDown61.ValueChanged, NumericUpDown69.ValueChanged, NumericUpDown70.ValueChanged, NumericUpDown79.ValueChanged
+        If Not Init_ready Or Folgefeld Then Return
+        Dim n As NumericUpDown = sender
+        Dim Wert As Decimal = n.Value
+        If n Is NumericUpDown32 Then
+            LORMETRO.RD_Data(62) = Wert
+        ElseIf n Is NumericUpDown31 Then
+            LORMETRO.RD_Data(63) = Wert
+        ElseIf n Is NumericUpDown33 Then
+            Wort_schreiben(136, Wert * 10)
+            Benutzergrenzen_schreiben()
+        ElseIf n Is NumericUpDown30 Then
+            Wort_schreiben(144, Wert * 10)
+            Benutzergrenzen_schreiben()
+        ElseIf n Is NumericUpDown18 Then
+            Wort_schreiben(30, Wert * 1000)
+        ElseIf n Is NumericUpDown22 Then
+            LORMETRO.RD_Data(121) = Wert
+        ElseIf n Is NumericUpDown20 Then
+            LORMETRO.RD_Data(123) = Wert
+        ElseIf n Is NumericUpDown21 Then
+            LORMETRO.RD_Data(122) = Wert
+        ElseIf n Is NumericUpDown24 Then
+            LORMETRO.dec_to_Byte(Wert, LORMETRO.RD_Data, 140)
+        ElseIf n Is NumericUpDown23 Then
+            LORMETRO.dec_to_Byte(Wert, LORMETRO.RD_Data, 148)
+        ElseIf n Is NumericUpDown25 Then
+            LORMETRO.dec_to_Byte(Wert, LORMETRO.RD_Data, 152)
+        ElseIf n Is NumericUpDown48 Then
+            Wort_schreiben(166, Wert * 10)
+        ElseIf n Is NumericUpDown45 Or n Is NumericUpDown52 Then
+            Zwei_Einheiten(n, NumericUpDown45, NumericUpDown52, 1000000, 112)     ' Lq in H and in µH
+        ElseIf n Is NumericUpDown46 Or n Is NumericUpDown53 Then
+            Zwei_Einheiten(n, NumericUpDown46, NumericUpDown53, 1000000, 116)     ' Ld in H and in µH
+        ElseIf n Is NumericUpDown47 Or n Is NumericUpDown51 Then
+            Zwei_Einheiten(n, NumericUpDown47, NumericUpDown51, 1000, 124)        ' R in Ω and in mΩ
+        ElseIf n Is NumericUpDown57 Then
+            Wort_schreiben(2, Wert * 10)
+        ElseIf n Is NumericUpDown58 Then
+            LORMETRO.RD_Data(4) = Wert
+        ElseIf n Is NumericUpDown59 Then
+            LORMETRO.RD_Data(5) = Wert
+        ElseIf n Is NumericUpDown68 Then
+            Wort_schreiben(12, Wert * 10)
+        ElseIf n Is NumericUpDown60 Then
+            Wort_schreiben(186, Wert * 1000000)
+        ElseIf n Is NumericUpDown61 Then
+            Wort_schreiben(188, Wert * 1000)
+        ElseIf n Is NumericUpDown69 Then
+            LORMETRO.RD_Data(66) = Wert
+        ElseIf n Is NumericUpDown70 Then
+            LORMETRO.RD_Data(65) = Wert
+        ElseIf n Is NumericUpDown79 Then
+            ' The inertia is read from the image only from version 870 on.
+            If (LORMETRO.Version >= 870) And (Parameter_File_Version >= 870) Then LORMETRO.dec_to_Byte(Wert, LORMETRO.RD_Data, 48)
+        End If
+    End Sub
+
+    ' One Single (at i) shown in two fields: in its own unit (Feld, regulator tab) and times Faktor
+    ' (Feld_mal, motor tab).
+    Private Sub Zwei_Einheiten(ByVal n As NumericUpDown, ByVal Feld As NumericUpDown, ByVal Feld_mal As NumericUpDown, ByVal Faktor As Decimal, ByVal i As Integer)
+        Dim Wert As Decimal = n.Value
+        If n Is Feld_mal Then Wert = Wert / Faktor
+        LORMETRO.dec_to_Byte(Wert, LORMETRO.RD_Data, i)
+        Folgen(Feld, Wert)
+        Folgen(Feld_mal, Wert * Faktor)
+    End Sub
+
+    ' Shows the value in the other field of a pair without writing it again.
+    Private Sub Folgen(ByVal n As NumericUpDown, ByVal Wert As Decimal)
+        Folgefeld = True
+        Wert_setzen(n, Wert)
+        Folgefeld = False
+    End Sub
+
+    ''' <summary>
+    ''' Kp / Ki factors (bytes 34, 35, 38, 39 in twentieths). From version 775 on; the four are read
+    ''' together (all shown as 1 when one byte is 0), so they are written together.
+    ''' </summary>
+    Private Sub Faktor_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown71.ValueChanged, NumericUpDown72.ValueChanged, NumericUpDown73.ValueChanged, NumericUpDown74.ValueChanged
+        If Not Init_ready Or (LORMETRO.Version <= 774) Or (Parameter_File_Version <= 774) Then Return
+        LORMETRO.RD_Data(34) = NumericUpDown71.Value * 20
+        LORMETRO.RD_Data(35) = NumericUpDown72.Value * 20
+        LORMETRO.RD_Data(38) = NumericUpDown73.Value * 20
+        LORMETRO.RD_Data(39) = NumericUpDown74.Value * 20
+    End Sub
+
+    ' Option 1 (byte 23 bit 7), inputs AND-ed (byte 67 bit 5, inverted), option byte 80 bit 5.
+    Private Sub Option_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox7.CheckedChanged, CheckBox9.CheckedChanged, CheckBox31.CheckedChanged
+        If Not Init_ready Then Return
+        Bit_schreiben(23, &H80, CheckBox7.Checked)
+        Bit_schreiben(67, &H20, Not CheckBox9.Checked)
+        Bit_schreiben(80, &H20, CheckBox31.Checked)
     End Sub
 
     Private Sub NumericUpDown35_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown35.ValueChanged
@@ -425,20 +566,27 @@ Partial Class Parameter_SLR
 
     Private Sub NumericUpDown54_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown54.ValueChanged
         If Not Init_ready Then Return
-        If Not ke_sync Then
-            ke_sync = True
+        If Not Folgefeld Then
+            Folgefeld = True
             Wert_setzen(NumericUpDown56, ke_rpmV(NumericUpDown54.Value))
-            ke_sync = False
+            Folgefeld = False
         End If
         LORMETRO.dec_to_Byte(NumericUpDown54.Value, LORMETRO.RD_Data, 44)
     End Sub
 
     Private Sub NumericUpDown56_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown56.ValueChanged
-        If Not Init_ready Or ke_sync Then Return
-        ke_sync = True
+        If Not Init_ready Or Folgefeld Then Return
+        Folgefeld = True
         Wert_setzen(NumericUpDown54, ke_rpmV(NumericUpDown56.Value))
-        ke_sync = False
+        Folgefeld = False
         LORMETRO.dec_to_Byte(NumericUpDown54.Value, LORMETRO.RD_Data, 44)
+    End Sub
+
+    ' Pole pairs (byte 20): the rpm/V field follows as it does for ke.
+    Private Sub NumericUpDown55_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown55.ValueChanged
+        If Not Init_ready Then Return
+        LORMETRO.RD_Data(20) = NumericUpDown55.Value
+        Folgen(NumericUpDown56, ke_rpmV(NumericUpDown54.Value))
     End Sub
 
     ' The measured ke of the identification, shown as rpm/V beside it.
@@ -492,18 +640,21 @@ Partial Class Parameter_SLR
         Schwellen_ordnen()
     End Sub
 
-    ' Low nibble of byte 120.
-    Private Sub ComboBox16_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox16.SelectedIndexChanged
+    ' Byte 120: low nibble ComboBox16, high nibble ComboBox17; "default" (or none) is 0.
+    Private Function Modus(ByVal cb As ComboBox, ByVal Modus1 As String) As Byte
+        If cb.SelectedItem = Modus1 Then Return 1
+        If cb.SelectedItem = "(mode2)" Then Return 2
+        If cb.SelectedItem = "(mode3)" Then Return 3
+        Return 0
+    End Function
+
+    Private Sub ComboBox16_17_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox16.SelectedIndexChanged, ComboBox17.SelectedIndexChanged
         If Not Init_ready Then Return
-        Dim m As Byte = 0
-        If ComboBox16.SelectedItem = "battery indicator" Then
-            m = 1
-        ElseIf ComboBox16.SelectedItem = "(mode2)" Then
-            m = 2
-        ElseIf ComboBox16.SelectedItem = "(mode3)" Then
-            m = 3
+        If sender Is ComboBox16 Then
+            LORMETRO.RD_Data(120) = (LORMETRO.RD_Data(120) And &HF0) Or Modus(ComboBox16, "battery indicator")
+        Else
+            LORMETRO.RD_Data(120) = (LORMETRO.RD_Data(120) And &HF) Or (Modus(ComboBox17, "DoubleClick") << 4)
         End If
-        LORMETRO.RD_Data(120) = (LORMETRO.RD_Data(120) And &HF0) Or m
     End Sub
 
     ' ---------------------------------------------------------------------------------------
@@ -611,6 +762,15 @@ Partial Class Parameter_SLR
 
     Private Sub RadioButton7_8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton7.CheckedChanged, RadioButton8.CheckedChanged
         If Not Init_ready Or Not CType(sender, RadioButton).Checked Then Return
+        rb78()
+    End Sub
+
+    ' Each input's / output's own function.
+    Private Sub ComboBox6_8_9_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox6.SelectedIndexChanged, ComboBox8.SelectedIndexChanged, ComboBox9.SelectedIndexChanged
+        rb56()
+    End Sub
+
+    Private Sub ComboBox7_15_18_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox7.SelectedIndexChanged, ComboBox15.SelectedIndexChanged, ComboBox18.SelectedIndexChanged
         rb78()
     End Sub
 
