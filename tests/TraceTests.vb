@@ -171,12 +171,20 @@ Public Class TraceTests
         Assert.Equal("Messung 7, Anlauf", Trace.Kommentar)
     End Sub
 
-    <Fact>
-    Public Sub A_file_without_a_comment_line_opens_and_gets_one()
+    ''' <summary>
+    ''' A trace file without a comment line: three samples 10 s apart (6 a minute), RPM 100, 200, 300.
+    ''' </summary>
+    Private Function Datei_ohne_Kommentar() As String
         Dim Datei As String = IO.Path.Combine(Ordner, "ohne.slt")
-        IO.File.WriteAllText(Datei, "-6, 600, 1, 0, 1, 0, 0" & vbCrLf & "-7, -50.0, 50.0, -2000, 2000," & vbCrLf &
+        IO.File.WriteAllText(Datei, "-6, 6, 1, 0, 1, 0, 0" & vbCrLf & "-7, -50.0, 50.0, -2000, 2000," & vbCrLf &
                              "1, 20, 0, 48, 100, 110, 5, 0, 6, 1500, 0" & vbCrLf & "2, 20, 0, 48, 200, 210, 7, 0, 8, 1500, 0" & vbCrLf &
                              "3, 20, 0, 48, 300, 310, 9, 0, 10, 1500, 0" & vbCrLf)
+        Return Datei
+    End Function
+
+    <Fact>
+    Public Sub A_file_without_a_comment_line_opens_and_gets_one()
+        Dim Datei As String = Datei_ohne_Kommentar()
         Öffnen(Datei)
         Assert.Equal("", Trace.Kommentar)
         Assert.Equal(50.0, Trace.myPane_TR.YAxis.Scale.Max)
@@ -193,6 +201,21 @@ Public Class TraceTests
         Öffnen(Datei)
         Assert.Equal("nachgetragen", Trace.Kommentar)
         Assert.Equal(Gelesen, Kurven())
+    End Sub
+
+    <Fact>
+    Public Sub A_curve_unchecked_leaves_the_trace_pane_and_checked_returns()
+        Öffnen(Datei_ohne_Kommentar())
+        Dim Gelesen = Kurven()
+
+        Trace.CheckBox2.Checked = False
+        Assert.Equal(Gelesen.Keys.Where(Function(k) k <> "Iq"), Kurven().Keys)
+        Trace.CheckBox2.Checked = True
+        Assert.Equal(Gelesen, Kurven())
+
+        Trace.RadioButton2.Checked = True
+        Dim RPM As IPointList = Trace.zg1.GraphPane.CurveList("RPM").Points
+        Assert.Equal({-100.0, -200.0, -300.0}, {RPM(0).Y, RPM(1).Y, RPM(2).Y})
     End Sub
 
     <Fact>

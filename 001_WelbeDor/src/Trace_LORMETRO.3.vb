@@ -147,6 +147,22 @@ Partial Public Class Trace_LORMETRO
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' A curve, Udc / 10, the RPM sign or the smoothing changed: the curves are drawn again.
+    ''' </summary>
+    Private Sub Kurvenwahl_Changed(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged, CheckBox2.CheckedChanged,
+        CheckBox3.CheckedChanged, CheckBox4.CheckedChanged, CheckBox5.CheckedChanged, CheckBox6.CheckedChanged, CheckBox7.CheckedChanged,
+        CheckBox8.CheckedChanged, CheckBox9.CheckedChanged, CheckBox12.CheckedChanged, RadioButton1.CheckedChanged,
+        RadioButton2.CheckedChanged, RadioButton3.CheckedChanged, NumericUpDown7.ValueChanged
+
+        If Grafik_OK = 1 Then
+            Kurven_füllen()
+            Kurven_erzeugen()
+            zg1.Invalidate()
+        End If
+
+    End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         If LORMETRO.TraceSpeicher_Start = 0 Then
