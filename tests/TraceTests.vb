@@ -219,6 +219,21 @@ Public Class TraceTests
     End Sub
 
     <Fact>
+    Public Sub Von_bis_and_the_axis_fields_set_the_axes()
+        Öffnen(Datei_ohne_Kommentar())
+        Trace.NumericUpDown1.Value = 5
+        Trace.NumericUpDown2.Value = 20
+        Trace.NumericUpDown5.Value = 1000
+
+        ' von / bis in seconds; the signal curves sit on X2 in minutes.
+        Assert.Equal(5.0, Trace.myPane_TR.XAxis.Scale.Min, 9)
+        Assert.Equal(20.0, Trace.myPane_TR.XAxis.Scale.Max, 9)
+        Assert.Equal(20 / 60, Trace.myPane_TR.X2Axis.Scale.Max, 9)
+        Assert.Equal(1000.0, Trace.myPane_TR.Y2Axis.Scale.Max)
+        Assert.Equal(5D, Math.Round(Trace.NumericUpDown1.Value, 2))
+    End Sub
+
+    <Fact>
     Public Sub Löschen_erases_the_trace_memory_after_asking()
         Warten(500)
         Dim Vorher As Integer = Samples_im_Gerät()

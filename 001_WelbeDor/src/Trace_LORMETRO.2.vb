@@ -223,6 +223,8 @@ Partial Public Class Trace_LORMETRO
         If myPane_TR.Y2Axis.Scale.Min < -100000 Then myPane_TR.Y2Axis.Scale.Min = -100000
         If myPane_TR.Y2Axis.Scale.Max < -100000 Then myPane_TR.Y2Axis.Scale.Max = -100000
 
+        ' The boxes are written from the axes, so Achsen_ValueChanged leaves them alone.
+        xAchsen_Update = 1
         If CheckBox11.Checked = True Then
             NumericUpDown2.Value = myPane_TR.X2Axis.Scale.Max
             NumericUpDown1.Value = myPane_TR.X2Axis.Scale.Min
@@ -246,6 +248,7 @@ Partial Public Class Trace_LORMETRO
 
         NumericUpDown5.Value = myPane_TR.Y2Axis.Scale.Max
         NumericUpDown6.Value = myPane_TR.Y2Axis.Scale.Min
+        xAchsen_Update = 0
 
     End Sub
 

@@ -163,6 +163,30 @@ Partial Public Class Trace_LORMETRO
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' A value entered into von / bis (in the unit of CheckBox11) or links / rechts max / min sets
+    ''' that axis limit. Button_MinMax and the scroll write the boxes with xAchsen_Update = 1.
+    ''' </summary>
+    Private Sub Achsen_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown1.ValueChanged, NumericUpDown2.ValueChanged,
+        NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged
+
+        If Grafik_OK = 1 And xAchsen_Update = 0 Then
+            Dim f As Double = If(CheckBox11.Checked, 1, 60)
+            If sender Is NumericUpDown1 Then myPane_TR.X2Axis.Scale.Min = NumericUpDown1.Value / f
+            If sender Is NumericUpDown2 Then myPane_TR.X2Axis.Scale.Max = NumericUpDown2.Value / f
+            If sender Is NumericUpDown3 Then myPane_TR.YAxis.Scale.Max = NumericUpDown3.Value
+            If sender Is NumericUpDown4 Then myPane_TR.YAxis.Scale.Min = NumericUpDown4.Value
+            If sender Is NumericUpDown5 Then myPane_TR.Y2Axis.Scale.Max = NumericUpDown5.Value
+            If sender Is NumericUpDown6 Then myPane_TR.Y2Axis.Scale.Min = NumericUpDown6.Value
+            Button_MinMax()
+            Cursor1()
+            Cursor2()
+            zg1.AxisChange()
+            zg1.Invalidate()
+        End If
+
+    End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         If LORMETRO.TraceSpeicher_Start = 0 Then
