@@ -234,6 +234,24 @@ Public Class TraceTests
     End Sub
 
     <Fact>
+    Public Sub Benutzer_2_loads_back_what_was_saved()
+        Haupt.MUXToolStripMenuItem.PerformClick()
+        Dim Mux As WelbeDor.Trace_SLR_MUX = MyProject.Forms.Trace_SLR_MUX
+        Dim Auswahl = Function() Enumerable.Range(1, 64).Select(Function(n) CType(Mux.Controls("ComboBox" & n), ComboBox).SelectedIndex).ToArray()
+        Mux.ComboBox10.SelectedIndex = 4
+        Mux.ComboBox64.SelectedIndex = 6
+        Dim Gespeichert = Auswahl()
+        Mux.Button9.PerformClick()
+
+        Mux.Button6.PerformClick()
+        Assert.NotEqual(Gespeichert, Auswahl())
+        Assert.Equal(Mux.Button7.Text, Mux.Button10.Text)
+        Mux.Button10.PerformClick()
+        Assert.Equal(Gespeichert, Auswahl())
+        Mux.Button3.PerformClick()
+    End Sub
+
+    <Fact>
     Public Sub Löschen_erases_the_trace_memory_after_asking()
         Warten(500)
         Dim Vorher As Integer = Samples_im_Gerät()

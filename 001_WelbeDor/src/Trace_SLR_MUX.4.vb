@@ -81,86 +81,22 @@ Partial Public Class Trace_SLR_MUX
     End Sub
 
     ''' <summary>
-    ''' Restores the first preset into all 64 boxes, reading only the U1 keys. The U2 keys written
-    ''' by Button9 are not read here.
+    ''' Restores a preset into all 64 boxes: Button7 the first one from the U1 keys, Button10 the
+    ''' second one from the U2 keys that Button9 writes.
     ''' </summary>
-    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click, Button10.Click
 
+        Dim Benutzer As String = If(sender Is Button10, "U2", "U1")
         ' Each stored value must be -1 or below that box's Items.Count. Anything else makes the
         ' SelectedIndex setter throw ArgumentOutOfRangeException, which stops the handler at that
         ' box. Earlier boxes are then already restored and later ones keep the old routing. For
         ' example, a box with 8 sources accepts -1 through 7, and a stored 8 throws.
-        ComboBox1.SelectedIndex = My.Settings.Trace_Mux_U1_1
-        ComboBox2.SelectedIndex = My.Settings.Trace_Mux_U1_2
-        ComboBox3.SelectedIndex = My.Settings.Trace_Mux_U1_3
-        ComboBox4.SelectedIndex = My.Settings.Trace_Mux_U1_4
-        ComboBox5.SelectedIndex = My.Settings.Trace_Mux_U1_5
-        ComboBox6.SelectedIndex = My.Settings.Trace_Mux_U1_6
-        ComboBox7.SelectedIndex = My.Settings.Trace_Mux_U1_7
-        ComboBox8.SelectedIndex = My.Settings.Trace_Mux_U1_8
-        ComboBox9.SelectedIndex = My.Settings.Trace_Mux_U1_9
-        ComboBox10.SelectedIndex = My.Settings.Trace_Mux_U1_10
-        ComboBox11.SelectedIndex = My.Settings.Trace_Mux_U1_11
-        ComboBox12.SelectedIndex = My.Settings.Trace_Mux_U1_12
-        ComboBox13.SelectedIndex = My.Settings.Trace_Mux_U1_13
-        ComboBox14.SelectedIndex = My.Settings.Trace_Mux_U1_14
-        ComboBox15.SelectedIndex = My.Settings.Trace_Mux_U1_15
-        ComboBox16.SelectedIndex = My.Settings.Trace_Mux_U1_16
-        ComboBox17.SelectedIndex = My.Settings.Trace_Mux_U1_17
-        ComboBox18.SelectedIndex = My.Settings.Trace_Mux_U1_18
-        ComboBox19.SelectedIndex = My.Settings.Trace_Mux_U1_19
-        ComboBox20.SelectedIndex = My.Settings.Trace_Mux_U1_20
-        ComboBox21.SelectedIndex = My.Settings.Trace_Mux_U1_21
-        ComboBox22.SelectedIndex = My.Settings.Trace_Mux_U1_22
-        ComboBox23.SelectedIndex = My.Settings.Trace_Mux_U1_23
-        ComboBox24.SelectedIndex = My.Settings.Trace_Mux_U1_24
-        ComboBox25.SelectedIndex = My.Settings.Trace_Mux_U1_25
-        ComboBox26.SelectedIndex = My.Settings.Trace_Mux_U1_26
-        ComboBox27.SelectedIndex = My.Settings.Trace_Mux_U1_27
-        ComboBox28.SelectedIndex = My.Settings.Trace_Mux_U1_28
-        ComboBox29.SelectedIndex = My.Settings.Trace_Mux_U1_29
-        ComboBox30.SelectedIndex = My.Settings.Trace_Mux_U1_30
-        ComboBox31.SelectedIndex = My.Settings.Trace_Mux_U1_31
-        ComboBox32.SelectedIndex = My.Settings.Trace_Mux_U1_32
-
-
         ' Each assignment that changes a box's index raises that box's SelectedIndexChanged before
-        ' the next line runs. Any reaction to those events therefore sees a routing that is part
+        ' the next box is set. Any reaction to those events therefore sees a routing that is part
         ' old and part restored until ComboBox64 is set.
-        ComboBox33.SelectedIndex = My.Settings.Trace_Mux_U1_33
-        ComboBox34.SelectedIndex = My.Settings.Trace_Mux_U1_34
-        ComboBox35.SelectedIndex = My.Settings.Trace_Mux_U1_35
-        ComboBox36.SelectedIndex = My.Settings.Trace_Mux_U1_36
-        ComboBox37.SelectedIndex = My.Settings.Trace_Mux_U1_37
-        ComboBox38.SelectedIndex = My.Settings.Trace_Mux_U1_38
-        ComboBox39.SelectedIndex = My.Settings.Trace_Mux_U1_39
-        ComboBox40.SelectedIndex = My.Settings.Trace_Mux_U1_40
-        ComboBox41.SelectedIndex = My.Settings.Trace_Mux_U1_41
-        ComboBox42.SelectedIndex = My.Settings.Trace_Mux_U1_42
-        ComboBox43.SelectedIndex = My.Settings.Trace_Mux_U1_43
-        ComboBox44.SelectedIndex = My.Settings.Trace_Mux_U1_44
-        ComboBox45.SelectedIndex = My.Settings.Trace_Mux_U1_45
-        ComboBox46.SelectedIndex = My.Settings.Trace_Mux_U1_46
-        ComboBox47.SelectedIndex = My.Settings.Trace_Mux_U1_47
-        ComboBox48.SelectedIndex = My.Settings.Trace_Mux_U1_48
-        ComboBox49.SelectedIndex = My.Settings.Trace_Mux_U1_49
-        ComboBox50.SelectedIndex = My.Settings.Trace_Mux_U1_50
-        ComboBox51.SelectedIndex = My.Settings.Trace_Mux_U1_51
-        ComboBox52.SelectedIndex = My.Settings.Trace_Mux_U1_52
-        ComboBox53.SelectedIndex = My.Settings.Trace_Mux_U1_53
-        ComboBox54.SelectedIndex = My.Settings.Trace_Mux_U1_54
-        ComboBox55.SelectedIndex = My.Settings.Trace_Mux_U1_55
-        ComboBox56.SelectedIndex = My.Settings.Trace_Mux_U1_56
-        ComboBox57.SelectedIndex = My.Settings.Trace_Mux_U1_57
-        ComboBox58.SelectedIndex = My.Settings.Trace_Mux_U1_58
-        ComboBox59.SelectedIndex = My.Settings.Trace_Mux_U1_59
-        ComboBox60.SelectedIndex = My.Settings.Trace_Mux_U1_60
-        ComboBox61.SelectedIndex = My.Settings.Trace_Mux_U1_61
-        ComboBox62.SelectedIndex = My.Settings.Trace_Mux_U1_62
-        ComboBox63.SelectedIndex = My.Settings.Trace_Mux_U1_63
-        ' Only after this line does every box match the stored preset.
-        ComboBox64.SelectedIndex = My.Settings.Trace_Mux_U1_64
-
+        For n = 1 To 64
+            CType(Controls("ComboBox" & n), ComboBox).SelectedIndex = My.Settings("Trace_Mux_" & Benutzer & "_" & n)
+        Next
 
     End Sub
 
