@@ -111,6 +111,20 @@ Public Class ProfilneuTests
         Assert.Equal(&HFFFF, CInt(s.Profilpunktposmax_array(2)))
     End Sub
 
+    <Fact>
+    Public Sub Neu_after_an_edit_opens_the_editor_on_the_initial_profile()
+        Editor_öffnen(2).Button1.PerformClick()  ' motor max: three points
+        Assert.Equal(3, CInt(MyProject.Forms.Signalkurveneu.Profilpunktposmax))
+        MyProject.Forms.LORMETRO.NeuToolStripMenuItem.PerformClick()
+        Dim p = MyProject.Forms.Profilneu
+        Warten()
+        Assert.True(p.Visible)
+        Assert.Empty(Application.OpenForms.OfType(Of WelbeDor.Signalkurveneu)())
+        Assert.Equal(2D, p.NumericUpDown8.Value)
+        Assert.Equal(100D, p.NumericUpDown3.Value)
+        Assert.Equal(&HFFFF, CInt(MyProject.Forms.Signalkurveneu.Profilpunktposmax_array(2)))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         MyProject.Forms.Profilneu.Close()
         MyProject.Forms.Signalkurveneu = Nothing

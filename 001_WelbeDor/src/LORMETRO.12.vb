@@ -3,10 +3,13 @@ Option Strict Off
 Partial Public Class LORMETRO
 
     ''' <summary>
-    ''' Signalkurve › Neu: die neue Signalkurve, deren Stromprofile Profilneu editiert.
+    ''' Signalkurve › Neu: Signalkurveneu beginnt neu mit den Anfangswerten seiner Stromprofile, und
+    ''' der Editor öffnet sich darauf (ein offener schließt sich vorher).
     ''' </summary>
     Private Sub NeuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NeuToolStripMenuItem.Click
-        Signalkurveneu.Show()
+        Signalkurveneu = Nothing
+        Profilneu.Close()
+        Profilneu.Show()
     End Sub
 
     ''' <summary>
