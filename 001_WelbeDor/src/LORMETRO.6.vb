@@ -160,9 +160,15 @@ Partial Public Class LORMETRO
         End If
     End Sub
 
+    ''' <summary>
+    ''' Closing the main window ends the program: the windows still open close with it.
+    ''' </summary>
     Private Sub LORMETRO_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Timer2.Stop()
         LORMETRO_DLL.CloseUSB()
+        For Each f As Form In New ArrayList(My.Application.OpenForms)
+            f.Close()
+        Next
     End Sub
 
 End Class
