@@ -45,8 +45,15 @@ Partial Class Parameter_SLR
         Next
         Label7.Text = My.Resources.Resource1.aktiveParameter & ": " & Parameterfile_Name(Parameterfile_neu)
 
-        Vars_aus_EEPROM_SLR()
+        Anzeigen()
+    End Sub
 
+    ''' <summary>
+    ''' Shows LORMETRO.RD_Data; the edit handlers write back only once it is shown.
+    ''' </summary>
+    Private Sub Anzeigen()
+        Init_ready = False
+        Vars_aus_EEPROM_SLR()
         NumericUpDown39_value_alt = NumericUpDown39.Value
         NumericUpDown40_value_alt = NumericUpDown40.Value
         NumericUpDown41_value_alt = NumericUpDown41.Value
@@ -205,15 +212,7 @@ Partial Class Parameter_SLR
         Next
         Parameter_geladen = True
 
-        Init_ready = False
-        Vars_aus_EEPROM_SLR()
-        NumericUpDown39_value_alt = NumericUpDown39.Value
-        NumericUpDown40_value_alt = NumericUpDown40.Value
-        NumericUpDown41_value_alt = NumericUpDown41.Value
-        NumericUpDown42_value_alt = NumericUpDown42.Value
-        NumericUpDown43_value_alt = NumericUpDown43.Value
-        NumericUpDown44_value_alt = NumericUpDown44.Value
-        Init_ready = True
+        Anzeigen()
         Label7.Text = My.Resources.Resource1.geladeneParameter & ": " & Name
     End Sub
 
