@@ -178,8 +178,8 @@ Public Class DialogTests
         Assert.Equal({1.25F, 0.8F}, Calibrate_Faktoren(Dll))
         F.Button2.PerformClick()
 
-        ' Hilfe › Options › Calibrate opens it again with what the device holds; factors out of
-        ' the range 0.5 to 2 show as its bounds.
+        ' Hilfe › Options › Calibrate opens it again with what the device holds; a factor above
+        ' 2 shows as 2, and 0 (an uncalibrated device) as 1.
         Haupt.CalibrateToolStripMenuItem.PerformClick()
         F = MyProject.Forms.Calibrate
         Assert.Equal(1.25D, F.NumericUpDown1.Value)
@@ -188,7 +188,7 @@ Public Class DialogTests
         Haupt.CalibrateToolStripMenuItem.PerformClick()
         F = MyProject.Forms.Calibrate
         Assert.Equal(2D, F.NumericUpDown1.Value)
-        Assert.Equal(0.5D, F.NumericUpDown2.Value)
+        Assert.Equal(1D, F.NumericUpDown2.Value)
     End Sub
 
     <Fact>

@@ -52,10 +52,10 @@ Public Class Calibrate
                 Dim val As Decimal
                 val = LORMETRO.Byte_to_dec(RXBuffer, 3) : If val > NumericUpDown1.Maximum Then
                     NumericUpDown1.Value = NumericUpDown1.Maximum
-                ElseIf val < NumericUpDown1.Minimum Then
-                    NumericUpDown1.Value = NumericUpDown1.Minimum
                 ElseIf val = 0 Then
                     NumericUpDown1.Value = 1
+                ElseIf val < NumericUpDown1.Minimum Then
+                    NumericUpDown1.Value = NumericUpDown1.Minimum
                 Else
                     NumericUpDown1.Value = val
                 End If
@@ -63,10 +63,10 @@ Public Class Calibrate
                 val = LORMETRO.Byte_to_dec(RXBuffer, 7)
                 If val > NumericUpDown2.Maximum Then
                     NumericUpDown2.Value = NumericUpDown2.Maximum
-                ElseIf val < NumericUpDown2.Minimum Then
-                    NumericUpDown2.Value = NumericUpDown2.Minimum
                 ElseIf val = 0 Then
                     NumericUpDown2.Value = 1
+                ElseIf val < NumericUpDown2.Minimum Then
+                    NumericUpDown2.Value = NumericUpDown2.Minimum
                 Else
                     NumericUpDown2.Value = val
                 End If
