@@ -159,7 +159,7 @@ Public Class FTB_D1
             My.Settings.FTB_D1_size = Me.Size
             My.Settings.FTB_D1_position = Me.Location
         End If
-        My.Settings.FTB_D1_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D1_state = Me.WindowState
         My.Settings.Save()
 
         Timer1.Stop()
