@@ -57,7 +57,7 @@ Public Class PW_neu
                 ' An empty new password is sent as eight zero bytes and removes the protection, so
                 ' PW_DA becomes False.
                 If MaskedTextBox2.Text = "" Then
-                    MsgBox(My.Resources.Resource1.Passwortschutzwurdeaufgehoben, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Question)
+                    MsgBox(My.Resources.Resource1.Passwortschutzwurdeaufgehoben, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground)
 
                     If Parameter_LORMETRO.Visible Then
                         Parameter_LORMETRO.Close()
