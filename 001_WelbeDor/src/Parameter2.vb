@@ -194,10 +194,10 @@ Public Class Parameter2
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim tmp16 As Short
+        Dim tmp16 As Integer
         If ((LORMETRO.MStatus(LORMETRO.Zone).Projekt = 5) Or (LORMETRO.MStatus(LORMETRO.Zone).Projekt = 32)) Then
 
-            ' The result must fit a Short (at most 32767) or the assignment raises an overflow.
+            ' The result is sent as two bytes, so only values from 0 to 65535 go out intact.
             ' Example: 80 % of a 1500 rpm maximum gives 80 * 1500 / 10 = 12000, sent in 0.1 rpm
             ' units.
             tmp16 = (NumericUpDown10.Value * J_CW_Spd0) / (10)
