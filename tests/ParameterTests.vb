@@ -59,12 +59,17 @@ Public Class ParameterTests
         ' The device gets other parameters behind the program's back: max speed 12000 rpm.
         Dim Daten = Gerät(Haupt)
         Daten(146) = &HE0 : Daten(147) = &H2E : Daten(184) = 0
+        Daten(36) = 0 : Daten(37) = 0                 ' and no motor current, as in a blank block
         Haupt.LORMETRO_DLL.COM_Z_SLR(Daten, Haupt.Parameterfile)
         Dim P = Parameter_öffnen(Haupt)
         Assert.True(P.Visible)
         Assert.Equal(12000D, P.NumericUpDown64.Value)
         Assert.Equal(12000D, P.NumericUpDown17.Maximum)
         Assert.Equal(CByte(&H2E), Haupt.RD_Data(147))
+        ' Without a current the current fields show and write their stored percentages unscaled.
+        Assert.Equal(100D, P.NumericUpDown36.Value)
+        P.NumericUpDown49.Value = 40
+        Assert.Equal(40, Haupt.RD_Data(18) + Haupt.RD_Data(19) * 256)
     End Sub
 
     <Fact>
