@@ -282,6 +282,7 @@ Partial Public Class Profilneu
 
             ai = NumericUpDown2.Value * 255 / 100
             NumericUpDown2.Value = (ai * 100) / 255
+            If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             If NumericUpDown7.Value > 1 Then
                 If NumericUpDown2.Value < 100 / 255 Then NumericUpDown2.Value = 0.392156862745098D
             End If
@@ -317,6 +318,7 @@ Partial Public Class Profilneu
 
             al = NumericUpDown9.Value * 255 / 100
             NumericUpDown9.Value = (al * 100) / 255
+            If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             If NumericUpDown7.Value > 1 Then
                 If NumericUpDown9.Value < 100 / 255 Then NumericUpDown9.Value = 0.392156862745098D
             End If
