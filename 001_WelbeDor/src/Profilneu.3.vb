@@ -239,11 +239,13 @@ Partial Public Class Profilneu
                 Dim i As Decimal = NumericUpDown8.Value - NumericUpDown7.Value
 
                 ' Each single shift is checked against the partner curve at once. On a crossing,
-                ' the entry written in this step gets its old value back and a message is shown.
+                ' all entries shifted so far get their old values back and a message is shown.
                 ' The point count and the selection are then left as they were.
+                Dim erster As UInt16
                 For zähler = 0 To i Step 1
                     If RadioButton1.Checked Then
                         Dim tempi As UInt16 = Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + zähler)
+                        If zähler = 0 Then erster = tempi
                         Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + zähler) = Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 1 + zähler)
                         ' Curves are checked in pairs: posmax against posmin (Profilpos_255 vs
                         ' Profilpos2_255) and negmax against negmin (Profilneg_255 vs
@@ -251,33 +253,52 @@ Partial Public Class Profilneu
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
                             Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + zähler) = tempi
+                            For rück = zähler - 1 To 1 Step -1
+                                Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + rück - 1)
+                            Next
+                            Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) = erster
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
                     ElseIf RadioButton2.Checked Then
                         Dim tempi As UInt16 = Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + zähler)
+                        If zähler = 0 Then erster = tempi
                         Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + zähler) = Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 1 + zähler)
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
                             Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + zähler) = tempi
+                            For rück = zähler - 1 To 1 Step -1
+                                Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + rück - 1)
+                            Next
+                            Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) = erster
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
                     ElseIf RadioButton3.Checked Then
                         Dim tempi As UInt16 = Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + zähler)
+                        If zähler = 0 Then erster = tempi
                         Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + zähler) = Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 1 + zähler)
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                             Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + zähler) = tempi
+                            For rück = zähler - 1 To 1 Step -1
+                                Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + rück - 1)
+                            Next
+                            Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) = erster
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
                     ElseIf RadioButton4.Checked Then
                         Dim tempi As UInt16 = Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + zähler)
+                        If zähler = 0 Then erster = tempi
                         Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + zähler) = Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 1 + zähler)
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                             Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + zähler) = tempi
+                            For rück = zähler - 1 To 1 Step -1
+                                Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + rück - 1)
+                            Next
+                            Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) = erster
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
