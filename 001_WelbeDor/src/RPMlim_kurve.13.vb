@@ -392,7 +392,7 @@ Partial Public Class RPMlim_kurve
         Arbeitspunkt_lesen()
 
         ' eine Anforderung während eines Durchgangs geht nicht verloren (ThreadTask2 löscht
-        ' Start_Calc_Picture am Ende)
+        ' Start_Calc_Picture zu Beginn des Durchgangs)
         If Bild_Anforderung And Task2_aktiv = False Then
             Bild_Anforderung = False
             Start_Calc_Picture = True

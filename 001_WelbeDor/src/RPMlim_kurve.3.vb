@@ -24,6 +24,7 @@ Partial Public Class RPMlim_kurve
         Do While Me.Visible
             If Task2_aktiv = False And Start_Calc_Picture = True Then
                 Task2_aktiv = True
+                Start_Calc_Picture = False
                 SWh = Stopwatch.StartNew
 
                 ' When the form is minimized no bitmap is built, but the pass still reports a new
@@ -32,64 +33,64 @@ Partial Public Class RPMlim_kurve
                     If is_menu = 1 Then
                         ' Motoring and generating functions are passed as a pair; maps with a
                         ' single function pass it twice.
-                        CreateBitmap_CPU(AddressOf F_Menu_1, AddressOf F_Menu_1)
                         Skalierung = 100 : Prozent = Schrittweite_prozent
                         Mmin = EM2 * 100
                         Mmax = EM1 * 100
+                        CreateBitmap_CPU(AddressOf F_Menu_1, AddressOf F_Menu_1)
 
                     ElseIf is_menu = 2 Then
-                        CreateBitmap_CPU(AddressOf F_ETA_Motor_mot_R, AddressOf F_ETA_Motor_gen_R)
                         Skalierung = 100 : Prozent = Schrittweite_prozent
                         Mmin = EM2 * 100
                         Mmax = EM1 * 100
+                        CreateBitmap_CPU(AddressOf F_ETA_Motor_mot_R, AddressOf F_ETA_Motor_gen_R)
 
                     ElseIf is_menu = 3 Then
-                        CreateBitmap_CPU(AddressOf F_ETA_ecu_mot_R, AddressOf F_ETA_ecu_gen_R)
                         Skalierung = 100 : Prozent = Schrittweite_prozent
                         Mmin = EE2 * 100
                         Mmax = EE1 * 100
+                        CreateBitmap_CPU(AddressOf F_ETA_ecu_mot_R, AddressOf F_ETA_ecu_gen_R)
 
                     ElseIf is_menu = 4 Then
-                        CreateBitmap_CPU(AddressOf F_ETA_sys_mot_R, AddressOf F_ETA_sys_gen_R)
                         Skalierung = 100 : Prozent = Schrittweite_prozent
                         Mmin = ES2 * 100
                         Mmax = ES1 * 100
+                        CreateBitmap_CPU(AddressOf F_ETA_sys_mot_R, AddressOf F_ETA_sys_gen_R)
 
                     ElseIf is_menu = 5 Then
-                        CreateBitmap_CPU(AddressOf F_Pmech_R, AddressOf F_Pmech_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PM1
+                        CreateBitmap_CPU(AddressOf F_Pmech_R, AddressOf F_Pmech_R)
 
                     ElseIf is_menu = 6 Then
-                        CreateBitmap_CPU(AddressOf F_Pac_R, AddressOf F_Pac_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PE1
+                        CreateBitmap_CPU(AddressOf F_Pac_R, AddressOf F_Pac_R)
 
                     ElseIf is_menu = 7 Then
-                        CreateBitmap_CPU(AddressOf F_Pdc_R, AddressOf F_Pdc_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PS1
+                        CreateBitmap_CPU(AddressOf F_Pdc_R, AddressOf F_Pdc_R)
 
                     ElseIf is_menu = 8 Then
-                        CreateBitmap_CPU(AddressOf F_Pv_mot_R, AddressOf F_Pv_mot_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PVM1
+                        CreateBitmap_CPU(AddressOf F_Pv_mot_R, AddressOf F_Pv_mot_R)
 
                     ElseIf is_menu = 9 Then
-                        CreateBitmap_CPU(AddressOf F_Pv_ecu_R, AddressOf F_Pv_ecu_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PVE1
+                        CreateBitmap_CPU(AddressOf F_Pv_ecu_R, AddressOf F_Pv_ecu_R)
 
                     ElseIf is_menu = 10 Then
-                        CreateBitmap_CPU(AddressOf F_Pv_sys_R, AddressOf F_Pv_sys_R)
                         Skalierung = 1 : Prozent = Schrittweite_prozent
                         Mmin = 0
                         Mmax = PVS1
+                        CreateBitmap_CPU(AddressOf F_Pv_sys_R, AddressOf F_Pv_sys_R)
                     End If
                 End If
                 SWh.Stop()
@@ -97,7 +98,6 @@ Partial Public Class RPMlim_kurve
                 ' Set only after CreateBitmap_CPU has returned, so a frame is flagged only once
                 ' its pass is done.
                 Frame_newh = True 'Neue Kurven sind jetzt fertig berechnet
-                Start_Calc_Picture = False
                 Task2_aktiv = False
                 Task2_lastrun = 0
                 System.Threading.Thread.Sleep(Task2_sleep)
