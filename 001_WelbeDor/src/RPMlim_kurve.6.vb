@@ -308,7 +308,11 @@ Partial Public Class RPMlim_kurve
 
             ' Returning True tells ZedGraph the event is handled, so it starts no zoom or pan of
             ' its own. This applies both to the status box drag and to the track point drag.
-            If myPane_AP.FindNearestObject(mousePt, zg1.CreateGraphics(), newObject, index) Then
+            Dim found As Boolean
+            Using g As Graphics = zg1.CreateGraphics()
+                found = myPane_AP.FindNearestObject(mousePt, g, newObject, index)
+            End Using
+            If found Then
                 Dim zgObj As GraphObj = TryCast(newObject, GraphObj)
                 ' check if text object and tag set
                 If ((Not (zgObj Is Nothing)) AndAlso (TypeOf zgObj Is TextObj) AndAlso (DirectCast(zgObj.Tag, String) = "Statusfenster")) Then
