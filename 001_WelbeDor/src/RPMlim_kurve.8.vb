@@ -310,9 +310,11 @@ Partial Public Class RPMlim_kurve
         If Polygonliste.Count >= Polygonliste.Polygone.Length - 1 Then
             ReDim Preserve Polygonliste.Polygone(Polygonliste.Polygone.Length + 1000)
             For j As Integer = 0 To Polygonliste.Polygone.Length - 1
-                ' Every slot, old and new, gets its point array set to upper bound 512 (513
-                ' entries).
-                ReDim Preserve Polygonliste.Polygone(j).Polygonpunkte(512)
+                ' Every slot whose point array is missing or smaller gets upper bound 512 (513
+                ' entries); larger arrays keep their size.
+                If Polygonliste.Polygone(j).Polygonpunkte Is Nothing OrElse Polygonliste.Polygone(j).Polygonpunkte.Length < 513 Then
+                    ReDim Preserve Polygonliste.Polygone(j).Polygonpunkte(512)
+                End If
             Next
         End If
 
@@ -428,9 +430,9 @@ Partial Public Class RPMlim_kurve
 
         For aktuelle_area = 1 To Area1.Count
 
-            Polygonliste.Polygone(Area1.Polygon(1)).Count += 1
-            Polygonliste.Polygone(Area1.Polygon(1)).Polygonpunkte(Polygonliste.Polygone(Area1.Polygon(1)).Count) = _
-                Polygonliste.Polygone(Area1.Polygon(1)).Polygonpunkte(1)
+            Polygonliste.Polygone(Area1.Polygon(aktuelle_area)).Count += 1
+            Polygonliste.Polygone(Area1.Polygon(aktuelle_area)).Polygonpunkte(Polygonliste.Polygone(Area1.Polygon(aktuelle_area)).Count) = _
+                Polygonliste.Polygone(Area1.Polygon(aktuelle_area)).Polygonpunkte(1)
         Next
 
     End Sub
