@@ -128,7 +128,7 @@ Public Class LORMETRO_DLL
             ' 0 is nonzero. Any failure sets CRC_Fehler_DLL to 1.
             If RXBuffer(1) = 4 Then
                 crc = 0
-                crc = RXBuffer(0) + RXBuffer(1) + read_bytes(0) + read_bytes(1)
+                crc = (CUInt(RXBuffer(0)) + RXBuffer(1) + read_bytes(0) + read_bytes(1)) And &HFFUI
                 If (read_bytes(2) <> crc) Or read_bytes(1) > 0 Or (RXBuffer(0) = 0) Then
                     CRC_Fehler_DLL = 1
                 End If
@@ -136,7 +136,7 @@ Public Class LORMETRO_DLL
                 ' A 3-byte reply with a matching checksum sets 2. With a wrong checksum,
                 ' CRC_Fehler_DLL stays as it was.
                 crc = 0
-                crc = RXBuffer(0) + RXBuffer(1) + read_bytes(0)
+                crc = (CUInt(RXBuffer(0)) + RXBuffer(1) + read_bytes(0)) And &HFFUI
                 If (read_bytes(1) = crc) Then
                     CRC_Fehler_DLL = 2
                 End If
@@ -230,7 +230,7 @@ Public Class LORMETRO_DLL
                         ergebnis = FT_Read_Bytes(USB_Handle, Daten, 1, read_msg)
                         RXbuffer(1) = Daten(0)
                     End If
-                    If check_time < 30 Then
+                    If check_time < 30 And RXbuffer(1) > 0 Then
                         check_time = 0
                         ergebnis = FT_GetQueueStatus(USB_Handle, A)
                         While A < RXbuffer(1) - 1 And check_time < 30
@@ -265,7 +265,7 @@ Public Class LORMETRO_DLL
                                 If i = 10 Then
                                     ' timeout Meldung
                                     Übertragungsfehler_Control = 1
-                                    MsgBox(My.Resources.Resource1.SeriellesKabelprüfen + vbNewLine + My.Resources.Resource1.USBKabelprüfen + vbNewLine + My.Resources.Resource1.Stromversorgungprüfen, vbCritical + vbQuestion + vbSystemModal + vbMsgBoxSetForeground)
+                                    MsgBox(My.Resources.Resource1.SeriellesKabelprüfen + vbNewLine + My.Resources.Resource1.USBKabelprüfen + vbNewLine + My.Resources.Resource1.Stromversorgungprüfen, vbCritical + vbSystemModal + vbMsgBoxSetForeground)
                                     Thread.Sleep(1000)
                                 End If
                                 If ergebnis = 0 Then
@@ -1401,13 +1401,16 @@ Public Class LORMETRO_DLL
     End Sub
     ''' <summary>
     ''' Clears the two low bits of byte 67 and writes only bytes 0 to 127 back in one &amp;H5A
-    ''' frame. If COM_9C gets no echoed &amp;H9E reply, bytes 0 to 127 are still zero and those
-    ''' zeros are sent.
+    ''' frame. If COM_9C gets no echoed &amp;H9E reply, nothing is written.
     ''' </summary>
     Public Sub ModeaufNull()
 
         Dim Data1(256) As Byte
+        RXBuffer(2) = 0
         COM_9C(Data1)
+        If RXBuffer(2) <> &H9E Then
+            Return
+        End If
         ' COM_9C already unlocked and locked again, so a fresh Aufschliessen is needed before the
         ' write.
         Aufschliessen()
