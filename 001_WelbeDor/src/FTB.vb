@@ -204,7 +204,7 @@ Public Class FTB
             My.Settings.FTB_position = Me.Location
         End If
 
-        My.Settings.FTB_state = WindowState
+        If WindowState <> FormWindowState.Minimized Then My.Settings.FTB_state = WindowState
         My.Settings.Save()
 
         Timer1.Stop()

@@ -158,7 +158,7 @@ Public Class FTB_D2
             My.Settings.FTB_D2_size = Me.Size
             My.Settings.FTB_D2_position = Me.Location
         End If
-        My.Settings.FTB_D2_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D2_state = Me.WindowState
         My.Settings.Save()
         Timer1.Stop()
 

@@ -178,13 +178,13 @@ Public Class FTB_D3
 
     Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
 
-        ' The state is always saved, so a maximized window reopens maximized with its last normal
-        ' bounds.
+        ' The state is saved unless minimized, so a maximized window reopens maximized with its
+        ' last normal bounds.
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.FTB_D3_size = Me.Size
             My.Settings.FTB_D3_position = Me.Location
         End If
-        My.Settings.FTB_D3_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D3_state = Me.WindowState
         My.Settings.Save()
 
         Timer1.Stop()

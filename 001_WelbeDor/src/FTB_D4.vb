@@ -172,7 +172,7 @@ Public Class FTB_D4
             My.Settings.FTB_D4_size = Me.Size
             My.Settings.FTB_D4_position = Me.Location
         End If
-        My.Settings.FTB_D4_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D4_state = Me.WindowState
         My.Settings.Save()
 
         Timer1.Stop()

@@ -167,7 +167,7 @@ Partial Public Class FTB_D5
             My.Settings.FTB_D5_size = Me.Size
             My.Settings.FTB_D5_position = Me.Location
         End If
-        My.Settings.FTB_D5_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D5_state = Me.WindowState
         My.Settings.Save()
 
 

@@ -152,7 +152,7 @@ ByVal mousePt As Point, ByVal objState As ZedGraphControl.ContextMenuObjectState
             My.Settings.FTB_D6_position = Me.Location
         End If
 
-        My.Settings.FTB_D6_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D6_state = Me.WindowState
         My.Settings.Save()
         Timer1.Stop()
 

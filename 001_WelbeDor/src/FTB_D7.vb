@@ -175,7 +175,7 @@ Partial Public Class FTB_D7
             My.Settings.FTB_D7_position = Me.Location
 
         End If
-        My.Settings.FTB_D7_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D7_state = Me.WindowState
         My.Settings.Save()
         Timer1.Stop()
 

@@ -149,7 +149,7 @@ Public Class FTB_D8
             My.Settings.FTB_D8_size = Me.Size
             My.Settings.FTB_D8_position = Me.Location
         End If
-        My.Settings.FTB_D8_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.FTB_D8_state = Me.WindowState
         My.Settings.Save()
         Timer1.Stop()
         Dim step_int As Integer = LORMETRO.boot_start

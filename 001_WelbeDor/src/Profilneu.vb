@@ -325,15 +325,15 @@ Partial Public Class Profilneu
 
         Timer1.Stop()
 
-        ' Bounds taken while maximized or minimized would overwrite the restore size, so only the
-        ' window state is saved in those cases.
+        ' Bounds taken while maximized or minimized would overwrite the restore size, so only a
+        ' maximized window state is saved in those cases.
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.profilneu_size = Me.Size
             My.Settings.profilneu_position = Me.Location
 
             Me.Visible = False
         End If
-        My.Settings.profilneu_state = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.profilneu_state = Me.WindowState
 
         My.Settings.Save()
     End Sub

@@ -10,13 +10,13 @@ Partial Public Class RPMlim_kurve
 
         ' Value 0 is FormWindowState.Normal. Size and position are stored only in that state, so
         ' maximized or minimized bounds never overwrite the saved normal bounds. The state itself
-        ' is always stored.
+        ' is stored unless minimized.
         If WindowState = 0 Then
             My.Settings.RPMlim_kurve_size = Size
             My.Settings.RPMlim_kurve_position = Location
         End If
 
-        My.Settings.RPMlim_kurve_state = WindowState
+        If WindowState <> FormWindowState.Minimized Then My.Settings.RPMlim_kurve_state = WindowState
         My.Settings.Save()
 
         RPMlim_kurve_geladen = False
