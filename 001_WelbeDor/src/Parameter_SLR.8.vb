@@ -267,10 +267,11 @@ Partial Class Parameter_SLR
     End Sub
 
     ''' <summary>
-    ''' A current in percent, as Vars_aus_EEPROM_SLR reads it: the stored value times Amps_alt / Amps.
+    ''' A current in percent, as Vars_aus_EEPROM_SLR reads it: the stored value times Amps_alt / Amps,
+    ''' or unscaled when Amps is 0.
     ''' </summary>
     Private Sub Strom_schreiben(ByVal i As Integer, ByVal Wert As Decimal)
-        Wort_schreiben(i, Wert * Amps / Amps_alt)
+        Wort_schreiben(i, Wert * If(Amps = 0, 1, Amps / Amps_alt))
     End Sub
 
     ' Imid (18/19): the low point may not lie above it.
