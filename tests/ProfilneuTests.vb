@@ -57,6 +57,8 @@ Public Class ProfilneuTests
         Warten()
         Dim punkte = p.zg1.GraphPane.CurveList.Where(Function(c) c.Points.Count = 3).Select(Function(c) c.Points(1)).ToList()
         Assert.Contains(punkte, Function(pp) pp.X = 64 And pp.Y = (kurve(2) And &HFF))
+        p.NumericUpDown7.Value = 0               ' below the first point: point 1 is chosen
+        Assert.Equal(1D, p.NumericUpDown7.Value)
     End Sub
 
     <Fact>

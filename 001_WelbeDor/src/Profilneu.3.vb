@@ -135,6 +135,7 @@ Partial Public Class Profilneu
     Private Sub NumericUpDown7_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown7.ValueChanged
         ' Changing the selection needs only the password flag, not the option bit.
         If LORMETRO.PW_richtig Then
+            If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             Init_neu()
             Grafik_aktualisieren = True
             Signalkurve_prüfen()
