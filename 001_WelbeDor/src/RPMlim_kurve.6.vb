@@ -10,13 +10,13 @@ Partial Public Class RPMlim_kurve
 
         ' Value 0 is FormWindowState.Normal. Size and position are stored only in that state, so
         ' maximized or minimized bounds never overwrite the saved normal bounds. The state itself
-        ' is always stored.
+        ' is stored unless minimized.
         If WindowState = 0 Then
             My.Settings.RPMlim_kurve_size = Size
             My.Settings.RPMlim_kurve_position = Location
         End If
 
-        My.Settings.RPMlim_kurve_state = WindowState
+        If WindowState <> FormWindowState.Minimized Then My.Settings.RPMlim_kurve_state = WindowState
         My.Settings.Save()
 
         RPMlim_kurve_geladen = False
@@ -308,7 +308,11 @@ Partial Public Class RPMlim_kurve
 
             ' Returning True tells ZedGraph the event is handled, so it starts no zoom or pan of
             ' its own. This applies both to the status box drag and to the track point drag.
-            If myPane_AP.FindNearestObject(mousePt, zg1.CreateGraphics(), newObject, index) Then
+            Dim found As Boolean
+            Using g As Graphics = zg1.CreateGraphics()
+                found = myPane_AP.FindNearestObject(mousePt, g, newObject, index)
+            End Using
+            If found Then
                 Dim zgObj As GraphObj = TryCast(newObject, GraphObj)
                 ' check if text object and tag set
                 If ((Not (zgObj Is Nothing)) AndAlso (TypeOf zgObj Is TextObj) AndAlso (DirectCast(zgObj.Tag, String) = "Statusfenster")) Then
