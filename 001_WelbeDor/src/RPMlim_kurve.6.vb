@@ -497,13 +497,13 @@ Partial Public Class RPMlim_kurve
 
                         myPane_AP.ReverseTransform(kontext_menu_eta_mouse_point, x_temp, y_temp)
                         ' Neuen Punkt an Cursor adden
-                        Cursor_Crosshair_ZG(2).Add2(x_temp, y_temp)
+                        Cursor_Crosshair_ZG(2).Add(x_temp, y_temp)
                         ' Both lists are kept sorted by X after each insert. List 3 gets a point
                         ' at the same X with Y = 0.
                         Cursor_Crosshair_ZG(2).Sort(SortType.XValues)
 
 
-                        Cursor_Crosshair_ZG(3).Add2(x_temp, 0)
+                        Cursor_Crosshair_ZG(3).Add(x_temp, 0)
                         Cursor_Crosshair_ZG(3).Sort(SortType.XValues)
                     Else
 

@@ -463,58 +463,58 @@ Partial Public Class Trace_LORMETRO
         ' cntpm is 1000. The division is floating point, so a cntpm of 0 gives infinite x values
         ' rather than an exception.
         For i = 1 To Flash_Zeilen - 1
-            T1_list.Add2(i / cntpm, T1_feld(i))
-            T2_list.Add2(i / cntpm, T2_feld(i))
+            T1_list.Add(i / cntpm, T1_feld(i))
+            T2_list.Add(i / cntpm, T2_feld(i))
             If (CheckBox12.Checked = True) Then
                 ' With CheckBox12 checked, Udc is plotted at a tenth of the stored value, so 5600
                 ' shows as 560.
-                UZK_list.Add2(i / cntpm, UZK_feld(i) / 10)
+                UZK_list.Add(i / cntpm, UZK_feld(i) / 10)
             Else
-                UZK_list.Add2(i / cntpm, UZK_feld(i))
+                UZK_list.Add(i / cntpm, UZK_feld(i))
             End If
             ' RadioButton1 plots speed as stored, RadioButton2 plots it negated, and RadioButton3
             ' plots its absolute value. With none checked, RPM_list and RPMS_list stay empty.
             If (RadioButton1.Checked = True) Then
-                RPM_list.Add2(i / cntpm, RPM_feld(i))
-                RPMS_list.Add2(i / cntpm, RPMS_feld(i))
+                RPM_list.Add(i / cntpm, RPM_feld(i))
+                RPMS_list.Add(i / cntpm, RPMS_feld(i))
             ElseIf (RadioButton2.Checked = True) Then
-                RPM_list.Add2(i / cntpm, (-1 * RPM_feld(i)))
-                RPMS_list.Add2(i / cntpm, (-1 * RPMS_feld(i)))
+                RPM_list.Add(i / cntpm, (-1 * RPM_feld(i)))
+                RPMS_list.Add(i / cntpm, (-1 * RPMS_feld(i)))
             ElseIf (RadioButton3.Checked = True) Then
                 If (RPM_feld(i) < 0) Then
-                    RPM_list.Add2(i / cntpm, (-1 * RPM_feld(i)))
+                    RPM_list.Add(i / cntpm, (-1 * RPM_feld(i)))
                 Else
-                    RPM_list.Add2(i / cntpm, RPM_feld(i))
+                    RPM_list.Add(i / cntpm, RPM_feld(i))
                 End If
                 If (RPMS_feld(i) < 0) Then
-                    RPMS_list.Add2(i / cntpm, (-1 * RPMS_feld(i)))
+                    RPMS_list.Add(i / cntpm, (-1 * RPMS_feld(i)))
                 Else
-                    RPMS_list.Add2(i / cntpm, RPMS_feld(i))
+                    RPMS_list.Add(i / cntpm, RPMS_feld(i))
                 End If
             End If
 
             ' Smoothed currents are plotted only for a value above 0; a value of 0 plots IQ_feld
             ' and ID_feld directly.
             If (NumericUpDown7.Value > 0) Then
-                IQ_list.Add2(i / cntpm, IQ3_feld(i))
-                ID_list.Add2(i / cntpm, ID3_feld(i))
+                IQ_list.Add(i / cntpm, IQ3_feld(i))
+                ID_list.Add(i / cntpm, ID3_feld(i))
             Else
-                IQ_list.Add2(i / cntpm, IQ_feld(i))
-                ID_list.Add2(i / cntpm, ID_feld(i))
+                IQ_list.Add(i / cntpm, IQ_feld(i))
+                ID_list.Add(i / cntpm, ID_feld(i))
             End If
-            IQS_list.Add2(i / cntpm, IQS_feld(i))
-            Signal1_list.Add2(i / cntpm, Signal1_feld(i))
-            Signal2_list.Add2(i / cntpm, Signal2_feld(i))
+            IQS_list.Add(i / cntpm, IQS_feld(i))
+            Signal1_list.Add(i / cntpm, Signal1_feld(i))
+            Signal2_list.Add(i / cntpm, Signal2_feld(i))
         Next
         If (CheckBox11.Checked = True) Then
             For i = 1 To Flash_Zeilen - 1
-                Dummy_list.Add2(i / cntpm, 0)
+                Dummy_list.Add(i / cntpm, 0)
             Next
         Else
             For i = 1 To Flash_Zeilen - 1
                 ' Dividing by cntpm / 60 makes these x values 60 times larger than the signal
                 ' times. For example, i = 500 with cntpm = 1000 gives 30 instead of 0.5.
-                Dummy_list.Add2(i / (cntpm / 60), 0)
+                Dummy_list.Add(i / (cntpm / 60), 0)
             Next
         End If
 
