@@ -1,7 +1,7 @@
 /*
  * STAND-IN for the FTDI D2XX library FTD2XX.DLL and the motor controller ("SinusLeistungsSteller")
  * behind it. There is NO real device here: this small shared library (libftd2xx_standin.so) plays
- * both, so that LORMETROCom.dll (002_LORMETROCom/src/LORMETRO_DLL.vb) can be run and tested under
+ * both, so that LORMETROCom.dll (LORMETROCom/src/LORMETRO_DLL.vb) can be run and tested under
  * Mono. LORMETROCom.dll.config maps "FTD2XX.DLL" to this .so; LORMETROCom.vbproj builds it with gcc.
  *
  * Contract:
