@@ -116,7 +116,7 @@ Public Class Calibrate
     ''' Bounds are saved only in the Normal state, so minimized or maximized bounds are never
     ''' stored.
     ''' </summary>
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub Calibrate_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.Calibrate_size = Me.Size
             My.Settings.Calibrate_position = Me.Location

@@ -117,7 +117,7 @@ Public Class codieren
         Check_options()
     End Sub
 
-    Private Sub Form1_Close(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub codieren_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         Dim ws As FormWindowState = Me.WindowState
         ' Size and position are saved only in the normal window state.
         If ws = FormWindowState.Normal Then

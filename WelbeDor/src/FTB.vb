@@ -36,7 +36,7 @@ Public Class FTB
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Compares against the screen count stored by the previous session before it is
         ' overwritten. Fewer screens now means the saved location may lie off every screen.
         If Screen.AllScreens.Length < My.Settings.FTB_screen Then LORMETRO.Screens_changed = True
@@ -143,7 +143,7 @@ Public Class FTB
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FTB_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         SetSize()
     End Sub
 
@@ -195,7 +195,7 @@ Public Class FTB
         myPane_FTB.XAxis.Cross = 0
     End Sub
 
-    Private Sub Form1_Close(Sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub FTB_FormClosed(Sender As Object, e As EventArgs) Handles Me.FormClosed
 
         ' Bounds are stored only in the normal state, so a maximized or minimized window does not
         ' overwrite the restored size.

@@ -27,7 +27,7 @@ Public Class FTB_D1
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_D1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         'if more screens als before reopen in primary screen
@@ -101,7 +101,7 @@ Public Class FTB_D1
         Timer1.Start()
 
     End Sub
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub FTB_D1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
         Call SetSize()
 
@@ -153,7 +153,7 @@ Public Class FTB_D1
         myPane_FTB_D1.XAxis.Cross = 0
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles MyBase.FormClosed
+    Private Sub FTB_D1_FormClosed(sender As Object, e As EventArgs) Handles MyBase.FormClosed
         'save screen size and position
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.FTB_D1_size = Me.Size

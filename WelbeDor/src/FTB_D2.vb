@@ -22,7 +22,7 @@ Public Class FTB_D2
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FTB_D2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Screen.AllScreens.Length < My.Settings.FTB_D2_screen Then
             LORMETRO.Screens_changed = True
         End If
@@ -101,7 +101,7 @@ Public Class FTB_D2
 
         Timer1.Start()
     End Sub
-    Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub FTB_D2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         SetSize()
     End Sub
     Public Sub SetSize()
@@ -152,7 +152,7 @@ Public Class FTB_D2
     ''' Size and position are stored only in the Normal state, so maximized or minimized bounds
     ''' never replace the restore bounds.
     ''' </summary>
-    Private Sub Form1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
+    Private Sub FTB_D2_FormClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
 
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.FTB_D2_size = Me.Size

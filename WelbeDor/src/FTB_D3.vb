@@ -25,7 +25,7 @@ Public Class FTB_D3
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_D3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         If Screen.AllScreens.Length < My.Settings.FTB_D3_screen Then
             LORMETRO.Screens_changed = True
@@ -113,7 +113,7 @@ Public Class FTB_D3
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub FTB_D3_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         SetSize()
     End Sub
 
@@ -176,7 +176,7 @@ Public Class FTB_D3
 
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub FTB_D3_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
 
         ' The state is saved unless minimized, so a maximized window reopens maximized with its
         ' last normal bounds.

@@ -28,7 +28,7 @@ Public Class FTB_D4
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_D4_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' When fewer screens are attached than at the last start, the change is flagged. The new
         ' count is then stored for the next comparison.
@@ -115,7 +115,7 @@ Public Class FTB_D4
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FTB_D4_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         SetSize()
     End Sub
 
@@ -164,7 +164,7 @@ Public Class FTB_D4
     End Sub
 
     ' #######################################################################
-    Private Sub Form1_Close(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub FTB_D4_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
 
         ' Size and position are stored only in the normal state, so the bounds of a maximized or
         ' minimized window never replace the restore bounds.

@@ -30,7 +30,7 @@ Partial Public Class FTB_D5
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FTB_D5_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Fewer screens than last session sets the flag, so the restored location gets checked
         ' below.
         If Screen.AllScreens.Length < My.Settings.FTB_D5_screen Then
@@ -116,7 +116,7 @@ Partial Public Class FTB_D5
         Timer1.Start()
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FTB_D5_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         SetSize()
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class FTB_D5
 
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub FTB_D5_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
         ' Minimized or maximized bounds are not saved, so the restored size and position survive.
         If Me.WindowState = FormWindowState.Normal Then
             My.Settings.FTB_D5_size = Me.Size

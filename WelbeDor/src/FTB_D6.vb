@@ -24,7 +24,7 @@ Public Class FTB_D6
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FTB_D6_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         ' Fewer screens than last session marks the layout as changed, so a saved position off the
         ' primary working area gets centred.
@@ -104,7 +104,7 @@ Public Class FTB_D6
         Timer1.Start()
 
     End Sub
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FTB_D6_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         SetSize()
     End Sub
     ''' <summary>
@@ -144,7 +144,7 @@ ByVal mousePt As Point, ByVal objState As ZedGraphControl.ContextMenuObjectState
         myPane_FTB_D6.XAxis.Cross = 0.0
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub FTB_D6_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
         ' Size and position are stored only in Normal state, so a maximised window reopens with
         ' its last normal bounds.
         If Me.WindowState = FormWindowState.Normal Then

@@ -26,7 +26,7 @@ Partial Public Class FTB_D7
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_D7_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Fewer screens than last session means the saved position may lie on a screen that no
         ' longer exists; the flag triggers the recentering check below.
@@ -112,7 +112,7 @@ Partial Public Class FTB_D7
         Timer1.Start()
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub FTB_D7_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Set the size and location of the graph control.
         SetSize()
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class FTB_D7
     End Sub
 
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub FTB_D7_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
 
         ' Save window size, state and position
 

@@ -22,7 +22,7 @@ Public Class FTB_D8
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FTB_D8_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' Fewer screens than in the last session means the saved position may lie on a screen that
         ' no longer exists.
@@ -98,7 +98,7 @@ Public Class FTB_D8
 
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub FTB_D8_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         SetSize()
     End Sub
 
@@ -142,7 +142,7 @@ Public Class FTB_D8
         myPane_FTB_D8.XAxis.Cross = 0
     End Sub
 
-    Private Sub Form1_Close(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FormClosed
+    Private Sub FTB_D8_FormClosed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FormClosed
         ' Size and position are stored only in the normal state, so the maximized or minimized
         ' bounds never replace the restore bounds.
         If Me.WindowState = FormWindowState.Normal Then

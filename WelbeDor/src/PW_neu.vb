@@ -141,7 +141,7 @@ Public Class PW_neu
 
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub PW_neu_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
 
         ' Bounds are saved only in the normal state.
         If Me.WindowState = FormWindowState.Normal Then

@@ -323,7 +323,7 @@ Public Class Parameter2
     ''' Size and position are stored only in the Normal state, so minimized or maximized bounds
     ''' never overwrite the saved window placement.
     ''' </summary>
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub Parameter2_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
         If (Me.WindowState = FormWindowState.Normal) Then
             My.Settings.parameter2_size = Me.Size
             My.Settings.parameter2_position = Me.Location

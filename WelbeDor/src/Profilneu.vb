@@ -237,7 +237,7 @@ Partial Public Class Profilneu
     End Sub
 
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Profilneu_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         SetSize()
     End Sub
 
@@ -320,7 +320,7 @@ Partial Public Class Profilneu
 
     End Sub
 
-    Private Sub Form1_Close(sender As Object, e As EventArgs) Handles Me.FormClosed
+    Private Sub Profilneu_FormClosed(sender As Object, e As EventArgs) Handles Me.FormClosed
 
 
         Timer1.Stop()

@@ -6,7 +6,7 @@ Partial Public Class RPMlim_kurve
     Inherits Form
 
 
-    Private Sub Form1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub RPMlim_kurve_FormClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
 
         ' Value 0 is FormWindowState.Normal. Size and position are stored only in that state, so
         ' maximized or minimized bounds never overwrite the saved normal bounds. The state itself

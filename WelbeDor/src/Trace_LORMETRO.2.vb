@@ -253,7 +253,7 @@ Partial Public Class Trace_LORMETRO
     End Sub
 
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Trace_LORMETRO_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         'align and size the control to fill the form
 
         Dim loc As New Point(10, 10)

@@ -337,7 +337,7 @@ Partial Public Class Trace_LORMETRO
     End Sub
 
     ''' <summary>
-    ''' The window's place for Form1_Load: size and position only from the Normal state, a
+    ''' The window's place for Trace_LORMETRO_Load: size and position only from the Normal state, a
     ''' minimized window keeps the last state.
     ''' </summary>
     Private Sub Trace_LORMETRO_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed

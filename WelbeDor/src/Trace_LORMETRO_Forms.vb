@@ -21,7 +21,7 @@ Partial Public Class Trace_LORMETRO
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
 
     Public Trace_Quelle As Byte
-    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub Trace_LORMETRO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Fewer screens than at the last load means a monitor was removed, so the saved place may
         ' now be off-screen. This code only sets the flag; it never clears it.
         If Screen.AllScreens.Length < My.Settings.Trace_LORMETRO_screen Then

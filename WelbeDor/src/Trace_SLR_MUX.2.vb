@@ -5,7 +5,7 @@ Partial Public Class Trace_SLR_MUX
     ''' Bounds are saved only in the Normal state, so the last restored size and position survive a
     ''' close while minimized or maximized.
     ''' </summary>
-    Private Sub Form1_Close(ByVal sender As Object, ByVal e As EventArgs) Handles Me.FormClosed
+    Private Sub Trace_SLR_MUX_FormClosed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.FormClosed
         ' Alle != Positionen und Groessen Speichern
 
         If Me.WindowState = FormWindowState.Normal Then
