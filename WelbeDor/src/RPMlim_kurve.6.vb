@@ -8,10 +8,9 @@ Partial Public Class RPMlim_kurve
 
     Private Sub RPMlim_kurve_FormClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
 
-        ' Value 0 is FormWindowState.Normal. Size and position are stored only in that state, so
-        ' maximized or minimized bounds never overwrite the saved normal bounds. The state itself
-        ' is stored unless minimized.
-        If WindowState = 0 Then
+        ' Size and position are stored only in the Normal state, so maximized or minimized bounds
+        ' never overwrite the saved normal bounds. The state itself is stored unless minimized.
+        If WindowState = FormWindowState.Normal Then
             My.Settings.RPMlim_kurve_size = Size
             My.Settings.RPMlim_kurve_position = Location
         End If
