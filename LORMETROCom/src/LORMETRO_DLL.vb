@@ -127,7 +127,6 @@ Public Class LORMETRO_DLL
             ' A 4-byte reply passes only when bytes 0 to 3 sum to byte 4, byte 3 is zero and byte
             ' 0 is nonzero. Any failure sets CRC_Fehler_DLL to 1.
             If RXBuffer(1) = 4 Then
-                crc = 0
                 crc = (CUInt(RXBuffer(0)) + RXBuffer(1) + read_bytes(0) + read_bytes(1)) And &HFFUI
                 If (read_bytes(2) <> crc) Or read_bytes(1) > 0 Or (RXBuffer(0) = 0) Then
                     CRC_Fehler_DLL = 1
@@ -135,7 +134,6 @@ Public Class LORMETRO_DLL
             ElseIf RXBuffer(1) = 3 Then
                 ' A 3-byte reply with a matching checksum sets 2. With a wrong checksum,
                 ' CRC_Fehler_DLL stays as it was.
-                crc = 0
                 crc = (CUInt(RXBuffer(0)) + RXBuffer(1) + read_bytes(0)) And &HFFUI
                 If (read_bytes(1) = crc) Then
                     CRC_Fehler_DLL = 2

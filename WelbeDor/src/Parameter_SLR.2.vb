@@ -11,7 +11,6 @@ Partial Class Parameter_SLR
         Dim i As Integer
         Dim LORMETRODemand As Decimal
         Dim tmp As Double
-        Dim rr As Decimal
         For i = 0 To 255
 
             ' The snapshot is taken before anything else touches LORMETRO.RD_Data. Later, byte 67 can
@@ -185,9 +184,6 @@ Partial Class Parameter_SLR
             ElseIf (Parameter2.J_MtrCur_Abregel / Parameter2.J_MtrCur0 * 100) < 1 Then
                 NumericUpDown34.Value = NumericUpDown34.Minimum
             Else
-                rr = Parameter2.J_MtrCur_Abregel
-                rr = Parameter2.J_MtrCur0
-                rr = Parameter2.J_MtrCur_Abregel / Parameter2.J_MtrCur0
                 NumericUpDown34.Value = (Parameter2.J_MtrCur_Abregel / Parameter2.J_MtrCur0 * 100)
             End If
         Else
