@@ -305,7 +305,7 @@ Partial Public Class RPMlim_kurve
         Farben2(103) = Color.White
         Color_to_Buffer()
         Linien_to_Buffer(CByte(NumericUpDown14.Value * 255 / 100))
-        Higlight_to_Buffer()
+        Highlight_to_Buffer()
     End Sub
 #End Region
 

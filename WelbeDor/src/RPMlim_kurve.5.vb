@@ -60,7 +60,7 @@ Partial Class RPMlim_kurve
         Color_Linien.BufferBytes(3) = CByte(192 - Alpha / 2)
     End Sub
 
-    Sub Higlight_to_Buffer()
+    Sub Highlight_to_Buffer()
         ReDim Color_Highlight.BufferBytes(4)
         Color_Highlight.BufferBytes(0) = 0
         Color_Highlight.BufferBytes(1) = 0
