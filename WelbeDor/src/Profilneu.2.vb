@@ -3,27 +3,32 @@ Partial Public Class Profilneu
 
     Private xx, yy As Short
     ''' <summary>
-    ''' Raw 0 to 255 values. t, aa, ad/ae, ag/ah, aj/ak and am/an hold the last accepted values that
-    ''' a crossing edit reverts to. s, v, ac, af, ai and al hold the freshly snapped input.
+    ''' Raw 0 to 255 values. Pos_N_plus_1_zuletzt, Pos_N_minus_1_zuletzt,
+    ''' Pos_N_posmax_zuletzt/Pegel_N_posmax_zuletzt, Pos_N_negmax_zuletzt/Pegel_N_negmax_zuletzt,
+    ''' Pos_N_minus_1_posmax_zuletzt/Pegel_N_minus_1_posmax_zuletzt and
+    ''' Pos_N_minus_1_negmax_zuletzt/Pegel_N_minus_1_negmax_zuletzt hold the last accepted values
+    ''' that a crossing edit reverts to. Pos_N_plus_1_roh, Pos_N_minus_1_roh, Pegel_N_posmax_roh,
+    ''' Pegel_N_negmax_roh, Pegel_N_minus_1_posmax_roh and Pegel_N_minus_1_negmax_roh hold the
+    ''' freshly snapped input.
     ''' </summary>
-    Private s As Short
-    Private t As Short
-    Private u As Short
-    Private v As Short
-    Private aa As Short
-    Private ab As Short
-    Private ac As Short
-    Private ad As Short
-    Private ae As Short
-    Private af As Short
-    Private ag As Short
-    Private ah As Short
-    Private ai As Short
-    Private aj As Short
-    Private ak As Short
-    Private al As Short
-    Private am As Short
-    Private an As Short
+    Private Pos_N_plus_1_roh As Short
+    Private Pos_N_plus_1_zuletzt As Short
+    Private Pegel_N_posmax_zu_Pos_N_plus_1 As Short
+    Private Pos_N_minus_1_roh As Short
+    Private Pos_N_minus_1_zuletzt As Short
+    Private Pegel_N_posmax_zu_Pos_N_minus_1 As Short
+    Private Pegel_N_posmax_roh As Short
+    Private Pos_N_posmax_zuletzt As Short
+    Private Pegel_N_posmax_zuletzt As Short
+    Private Pegel_N_negmax_roh As Short
+    Private Pos_N_negmax_zuletzt As Short
+    Private Pegel_N_negmax_zuletzt As Short
+    Private Pegel_N_minus_1_posmax_roh As Short
+    Private Pos_N_minus_1_posmax_zuletzt As Short
+    Private Pegel_N_minus_1_posmax_zuletzt As Short
+    Private Pegel_N_minus_1_negmax_roh As Short
+    Private Pos_N_minus_1_negmax_zuletzt As Short
+    Private Pegel_N_minus_1_negmax_zuletzt As Short
 
     Private Sub NumericUpDown6_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown6.ValueChanged
         ' An edit needs the password flag and bit &H2 of S_K_Option. Otherwise the spinner keeps
@@ -33,8 +38,8 @@ Partial Public Class Profilneu
             ' conversion rounds to even, 128, and the spinner then shows 128 * 100 / 255 =
             ' 50.196%. Setting Value raises ValueChanged again, but that pass computes 128 again,
             ' leaves Value unchanged and stops.
-            s = NumericUpDown6.Value * 255 / 100
-            NumericUpDown6.Value = (s * 100) / 255
+            Pos_N_plus_1_roh = NumericUpDown6.Value * 255 / 100
+            NumericUpDown6.Value = (Pos_N_plus_1_roh * 100) / 255
             ' Point index 0 is forced to 1. This raises NumericUpDown7's own ValueChanged before
             ' this handler goes on.
             If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
@@ -47,27 +52,27 @@ Partial Public Class Profilneu
                         ' its neighbours are N and N + 2, and it must stay strictly between their
                         ' positions. Example: a next position of 128 with input 130 clamps to 127,
                         ' shown as 49.80%.
-                        If (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= s Then
+                        If (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8) - 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8 >= s Then
+                        ElseIf (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8 >= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8) + 1) * 100) / 255
                         End If
                     ElseIf RadioButton2.Checked = True Then
-                        If (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= s Then
+                        If (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8) - 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8 >= s Then
+                        ElseIf (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8 >= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8) + 1) * 100) / 255
                         End If
                     ElseIf RadioButton3.Checked = True Then
-                        If (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= s Then
+                        If (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 2) And &HFF00) >> 8) - 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8 >= s Then
+                        ElseIf (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8 >= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8) + 1) * 100) / 255
                         End If
                     ElseIf RadioButton4.Checked = True Then
-                        If (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= s Then
+                        If (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8 <= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 2) And &HFF00) >> 8) - 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8 >= s Then
+                        ElseIf (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8 >= Pos_N_plus_1_roh Then
                             NumericUpDown6.Value = ((((Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8) + 1) * 100) / 255
                         End If
                     End If
@@ -82,41 +87,41 @@ Partial Public Class Profilneu
                     ' The max and min curves of one sign are always compared as a pair, min curve
                     ' first, whichever of the two was edited.
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        ' Setting the spinner back raises ValueChanged again. That nested run
-                        ' writes t back into the array and rebuilds the curve, so the crossing
-                        ' edit is undone only through this re-entry. The array itself is not
-                        ' restored here.
-                        NumericUpDown6.Value = (t * 100) / 255
-                    Else : t = s
+                        ' Setting the spinner back raises ValueChanged again. That nested run writes
+                        ' Pos_N_plus_1_zuletzt back into the array and rebuilds the curve, so the
+                        ' crossing edit is undone only through this re-entry. The array itself is
+                        ' not restored here.
+                        NumericUpDown6.Value = (Pos_N_plus_1_zuletzt * 100) / 255
+                    Else : Pos_N_plus_1_zuletzt = Pos_N_plus_1_roh
                     End If
                 ElseIf RadioButton2.Checked = True Then
                     Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + 1) And &HFF) + ((NumericUpDown6.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        NumericUpDown6.Value = (t * 100) / 255
-                    Else : t = s
+                        NumericUpDown6.Value = (Pos_N_plus_1_zuletzt * 100) / 255
+                    Else : Pos_N_plus_1_zuletzt = Pos_N_plus_1_roh
                     End If
                 ElseIf RadioButton3.Checked = True Then
                     Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + 1) And &HFF) + ((NumericUpDown6.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown6.Value = (t * 100) / 255
-                    Else : t = s
+                        NumericUpDown6.Value = (Pos_N_plus_1_zuletzt * 100) / 255
+                    Else : Pos_N_plus_1_zuletzt = Pos_N_plus_1_roh
                     End If
                 ElseIf RadioButton4.Checked = True Then
                     Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 1) And &HFF) + ((NumericUpDown6.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown6.Value = (t * 100) / 255
-                    Else : t = s
+                        NumericUpDown6.Value = (Pos_N_plus_1_zuletzt * 100) / 255
+                    Else : Pos_N_plus_1_zuletzt = Pos_N_plus_1_roh
                     End If
                 End If
                 Grafik_aktualisieren = True
             Else
                 ' With marker set, the current spinner values only become the baseline that a
                 ' later crossing edit falls back to.
-                t = NumericUpDown6.Value * 255 / 100
-                u = NumericUpDown3.Value * 255 / 100
+                Pos_N_plus_1_zuletzt = NumericUpDown6.Value * 255 / 100
+                Pegel_N_posmax_zu_Pos_N_plus_1 = NumericUpDown3.Value * 255 / 100
             End If
             ' Both checks run after every edit that passes the gate, in either marker branch.
             Signalkurve_prüfen()
@@ -126,8 +131,8 @@ Partial Public Class Profilneu
 
     Private Sub NumericUpDown1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         If (LORMETRO.PW_richtig And (Control.S_K_Option And &H2) = &H2) Then
-            v = NumericUpDown1.Value * 255 / 100
-            NumericUpDown1.Value = (v * 100) / 255
+            Pos_N_minus_1_roh = NumericUpDown1.Value * 255 / 100
+            NumericUpDown1.Value = (Pos_N_minus_1_roh * 100) / 255
             If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             If marker = 0 Then
                 ' NumericUpDown1 edits element N - 1, so its neighbours are N - 2 and N. Requiring
@@ -135,27 +140,27 @@ Partial Public Class Profilneu
                 ' a neighbour check.
                 If (NumericUpDown7.Value > 1) Then
                     If RadioButton1.Checked = True Then
-                        If (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= v Then
+                        If (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8) + 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8 <= v Then
+                        ElseIf (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8 <= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) And &HFF00) >> 8) - 1) * 100) / 255
                         End If
                     ElseIf RadioButton2.Checked = True Then
-                        If (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= v Then
+                        If (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8) + 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8 <= v Then
+                        ElseIf (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8 <= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) And &HFF00) >> 8) - 1) * 100) / 255
                         End If
                     ElseIf RadioButton3.Checked = True Then
-                        If (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= v Then
+                        If (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 2) And &HFF00) >> 8) + 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8 <= v Then
+                        ElseIf (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8 <= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) And &HFF00) >> 8) - 1) * 100) / 255
                         End If
                     ElseIf RadioButton4.Checked = True Then
-                        If (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= v Then
+                        If (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8 >= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 2) And &HFF00) >> 8) + 1) * 100) / 255
-                        ElseIf (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8 <= v Then
+                        ElseIf (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8 <= Pos_N_minus_1_roh Then
                             NumericUpDown1.Value = ((((Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) >> 8) - 1) * 100) / 255
                         End If
                     End If
@@ -163,39 +168,39 @@ Partial Public Class Profilneu
 
                 If RadioButton1.Checked = True Then
                     ' The position byte of element N - 1 is replaced and its level byte is kept. A
-                    ' revert at aa re-enters and writes the old position back.
+                    ' revert at Pos_N_minus_1_zuletzt re-enters and writes the old position back.
                     Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 1) And &HFF) + ((NumericUpDown1.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        NumericUpDown1.Value = (aa * 100) / 255
-                    Else : aa = v
+                        NumericUpDown1.Value = (Pos_N_minus_1_zuletzt * 100) / 255
+                    Else : Pos_N_minus_1_zuletzt = Pos_N_minus_1_roh
                     End If
                 ElseIf RadioButton2.Checked = True Then
                     Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value - 1) And &HFF) + ((NumericUpDown1.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        NumericUpDown1.Value = (aa * 100) / 255
-                    Else : aa = v
+                        NumericUpDown1.Value = (Pos_N_minus_1_zuletzt * 100) / 255
+                    Else : Pos_N_minus_1_zuletzt = Pos_N_minus_1_roh
                     End If
                 ElseIf RadioButton3.Checked = True Then
                     Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value - 1) And &HFF) + ((NumericUpDown1.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown1.Value = (aa * 100) / 255
-                    Else : aa = v
+                        NumericUpDown1.Value = (Pos_N_minus_1_zuletzt * 100) / 255
+                    Else : Pos_N_minus_1_zuletzt = Pos_N_minus_1_roh
                     End If
                 ElseIf RadioButton4.Checked = True Then
                     Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 1) And &HFF) + ((NumericUpDown1.Value * 255 / 100) << 8) ' x-Wert
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown1.Value = (aa * 100) / 255
-                    Else : aa = v
+                        NumericUpDown1.Value = (Pos_N_minus_1_zuletzt * 100) / 255
+                    Else : Pos_N_minus_1_zuletzt = Pos_N_minus_1_roh
                     End If
                 End If
                 Grafik_aktualisieren = True
             Else
-                aa = NumericUpDown1.Value * 255 / 100
-                ab = NumericUpDown3.Value * 255 / 100
+                Pos_N_minus_1_zuletzt = NumericUpDown1.Value * 255 / 100
+                Pegel_N_posmax_zu_Pos_N_minus_1 = NumericUpDown3.Value * 255 / 100
             End If
             Signalkurve_prüfen()
             Endpunkte_prüfen()
@@ -204,8 +209,8 @@ Partial Public Class Profilneu
 
     Private Sub NumericUpDown3_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown3.ValueChanged
         If (LORMETRO.PW_richtig And (Control.S_K_Option And &H2) = &H2) Then
-            ac = NumericUpDown3.Value * 255 / 100
-            NumericUpDown3.Value = (ac * 100) / 255
+            Pegel_N_posmax_roh = NumericUpDown3.Value * 255 / 100
+            NumericUpDown3.Value = (Pegel_N_posmax_roh * 100) / 255
             If NumericUpDown7.Value > 1 Then
                 ' Beyond the first point the level may not drop to raw 0. 0.392156862745098 is 100
                 ' / 255, one raw step.
@@ -224,17 +229,17 @@ Partial Public Class Profilneu
                     ' On a crossing both baseline values are restored, but only the level is
                     ' pushed back into the spinner. That re-enters the handler, which rewrites the
                     ' array with it.
-                    xx = ad
-                    yy = ae
+                    xx = Pos_N_posmax_zuletzt
+                    yy = Pegel_N_posmax_zuletzt
                     NumericUpDown3.Value = (yy * 100) / 255
                 Else
-                    ad = xx
-                    ae = yy
+                    Pos_N_posmax_zuletzt = xx
+                    Pegel_N_posmax_zuletzt = yy
                 End If
                 Grafik_aktualisieren = True
             Else
-                ad = NumericUpDown4.Value * 255 / 100
-                ae = NumericUpDown3.Value * 255 / 100
+                Pos_N_posmax_zuletzt = NumericUpDown4.Value * 255 / 100
+                Pegel_N_posmax_zuletzt = NumericUpDown3.Value * 255 / 100
             End If
 
             Signalkurve_prüfen()
@@ -244,32 +249,32 @@ Partial Public Class Profilneu
 
     Private Sub NumericUpDown10_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown10.ValueChanged
         If (LORMETRO.PW_richtig And (Control.S_K_Option And &H2) = &H2) Then
-            af = NumericUpDown10.Value * 255 / 100
-            NumericUpDown10.Value = (af * 100) / 255
+            Pegel_N_negmax_roh = NumericUpDown10.Value * 255 / 100
+            NumericUpDown10.Value = (Pegel_N_negmax_roh * 100) / 255
             If NumericUpDown7.Value > 1 Then
                 If NumericUpDown10.Value < 100 / 255 Then NumericUpDown10.Value = 0.392156862745098D
             End If
             If marker = 0 Then
                 xx = NumericUpDown4.Value * 255 / 100
-                ' The negative-side level is stored positive in the array but kept negated in yy
-                ' and ah, and the undo negates it back. Example: 10% gives 25.5, rounded to 26,
-                ' kept as -26 and shown again as 10.196%.
+                ' The negative-side level is stored positive in the array but kept negated in yy and
+                ' Pegel_N_negmax_zuletzt, and the undo negates it back. Example: 10% gives 25.5,
+                ' rounded to 26, kept as -26 and shown again as 10.196%.
                 yy = -CShort(NumericUpDown10.Value * 255 / 100)
                 Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) = (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) And &HFF00) + (NumericUpDown10.Value * 255 / 100)
                 Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                 If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = ag
-                    yy = ah
+                    xx = Pos_N_negmax_zuletzt
+                    yy = Pegel_N_negmax_zuletzt
                     NumericUpDown10.Value = (-yy * 100) / 255
                 Else
-                    ag = xx
-                    ah = yy
+                    Pos_N_negmax_zuletzt = xx
+                    Pegel_N_negmax_zuletzt = yy
                 End If
                 ' While isDragPoint is set, this handler leaves the redraw flag untouched.
                 If Not isDragPoint Then Grafik_aktualisieren = True
             Else
-                ag = NumericUpDown4.Value * 255 / 100
-                ah = -CShort(NumericUpDown10.Value * 255 / 100)
+                Pos_N_negmax_zuletzt = NumericUpDown4.Value * 255 / 100
+                Pegel_N_negmax_zuletzt = -CShort(NumericUpDown10.Value * 255 / 100)
             End If
 
             Signalkurve_prüfen()
@@ -280,8 +285,8 @@ Partial Public Class Profilneu
     Private Sub NumericUpDown2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown2.ValueChanged
         If (LORMETRO.PW_richtig And (Control.S_K_Option And &H2) = &H2) Then
 
-            ai = NumericUpDown2.Value * 255 / 100
-            NumericUpDown2.Value = (ai * 100) / 255
+            Pegel_N_minus_1_posmax_roh = NumericUpDown2.Value * 255 / 100
+            NumericUpDown2.Value = (Pegel_N_minus_1_posmax_roh * 100) / 255
             If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             If NumericUpDown7.Value > 1 Then
                 If NumericUpDown2.Value < 100 / 255 Then NumericUpDown2.Value = 0.392156862745098D
@@ -294,17 +299,17 @@ Partial Public Class Profilneu
                 Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value - 1) And &HFF00) + (NumericUpDown2.Value * 255 / 100)
                 Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
                 If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                    xx = aj
-                    yy = ak
+                    xx = Pos_N_minus_1_posmax_zuletzt
+                    yy = Pegel_N_minus_1_posmax_zuletzt
                     NumericUpDown2.Value = (yy * 100) / 255
                 Else
-                    aj = xx
-                    ak = yy
+                    Pos_N_minus_1_posmax_zuletzt = xx
+                    Pegel_N_minus_1_posmax_zuletzt = yy
                 End If
                 Grafik_aktualisieren = True
             Else
-                aj = NumericUpDown1.Value * 255 / 100
-                ak = NumericUpDown2.Value * 255 / 100
+                Pos_N_minus_1_posmax_zuletzt = NumericUpDown1.Value * 255 / 100
+                Pegel_N_minus_1_posmax_zuletzt = NumericUpDown2.Value * 255 / 100
             End If
 
             Signalkurve_prüfen()
@@ -316,8 +321,8 @@ Partial Public Class Profilneu
     Private Sub NumericUpDown9_ValueChanged(sender As System.Object, e As System.EventArgs) Handles NumericUpDown9.ValueChanged
         If (LORMETRO.PW_richtig And (Control.S_K_Option And &H2) = &H2) Then
 
-            al = NumericUpDown9.Value * 255 / 100
-            NumericUpDown9.Value = (al * 100) / 255
+            Pegel_N_minus_1_negmax_roh = NumericUpDown9.Value * 255 / 100
+            NumericUpDown9.Value = (Pegel_N_minus_1_negmax_roh * 100) / 255
             If NumericUpDown7.Value = 0 Then NumericUpDown7.Value = 1
             If NumericUpDown7.Value > 1 Then
                 If NumericUpDown9.Value < 100 / 255 Then NumericUpDown9.Value = 0.392156862745098D
@@ -330,17 +335,17 @@ Partial Public Class Profilneu
                 Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 1) = (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value - 1) And &HFF00) + (NumericUpDown9.Value * 255 / 100)
                 Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                 If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = am
-                    yy = an
+                    xx = Pos_N_minus_1_negmax_zuletzt
+                    yy = Pegel_N_minus_1_negmax_zuletzt
                     NumericUpDown9.Value = (-yy * 100) / 255
                 Else
-                    am = xx
-                    an = yy
+                    Pos_N_minus_1_negmax_zuletzt = xx
+                    Pegel_N_minus_1_negmax_zuletzt = yy
                 End If
                 Grafik_aktualisieren = True
             Else
-                am = NumericUpDown1.Value * 255 / 100
-                an = -CShort(NumericUpDown9.Value * 255 / 100)
+                Pos_N_minus_1_negmax_zuletzt = NumericUpDown1.Value * 255 / 100
+                Pegel_N_minus_1_negmax_zuletzt = -CShort(NumericUpDown9.Value * 255 / 100)
             End If
 
             Signalkurve_prüfen()

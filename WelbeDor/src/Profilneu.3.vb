@@ -11,15 +11,17 @@ Partial Public Class Profilneu
     Dim lastindex As Byte
 
     ''' <summary>
-    ''' ap/aq hold the last accepted raw x/y of the point after the selection on the positive curve.
-    ''' at/au hold the same for the negative curve, with au negated. These are the rollback values
-    ''' after a crossing.
+    ''' Pos_N_plus_1_posmax_zuletzt/Pegel_N_plus_1_posmax_zuletzt hold the last accepted raw x/y of
+    ''' the point after the selection on the positive curve.
+    ''' Pos_N_plus_1_negmax_zuletzt/Pegel_N_plus_1_negmax_zuletzt hold the same for the negative
+    ''' curve, with Pegel_N_plus_1_negmax_zuletzt negated. These are the rollback values after a
+    ''' crossing.
     ''' </summary>
-    Dim ao As Short
-    Dim ap As Short
-    Dim aq As Short
-    Dim ar As Short
-    Dim au As Short
+    Dim Pegel_N_plus_1_posmax_roh As Short
+    Dim Pos_N_plus_1_posmax_zuletzt As Short
+    Dim Pegel_N_plus_1_posmax_zuletzt As Short
+    Dim Pegel_N_plus_1_negmax_roh As Short
+    Dim Pegel_N_plus_1_negmax_zuletzt As Short
 
 
     Private Sub NumericUpDown5_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown5.ValueChanged
@@ -29,9 +31,9 @@ Partial Public Class Profilneu
             ' Conversion to Short snaps to the nearest raw step, with halves going to even.
             ' Writing the snapped percent back raises this handler once more, with an unchanged
             ' raw value. Example: 50 % gives 127.5, which is stored as 128 and shown as 50.196 %.
-            ao = NumericUpDown5.Value * 255 / 100
+            Pegel_N_plus_1_posmax_roh = NumericUpDown5.Value * 255 / 100
 
-            NumericUpDown5.Value = (ao * 100) / 255
+            NumericUpDown5.Value = (Pegel_N_plus_1_posmax_roh * 100) / 255
             ' While the selected point is not the last one, this value cannot drop below one raw
             ' step, 1/2.55 ≈ 0.392 %.
             If NumericUpDown7.Value < NumericUpDown8.Value Then
@@ -53,18 +55,19 @@ Partial Public Class Profilneu
                 ' the high byte is kept and only the y byte is replaced.
                 Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + 1) And &HFF00) + NumericUpDown5.Value * 255 / 100
                 Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
-                ' A True result is treated as a crossing with the partner curve. The edit then
-                ' rolls back to the last accepted point held in ap/aq.
+                ' A True result is treated as a crossing with the partner curve. The edit then rolls
+                ' back to the last accepted point held in
+                ' Pos_N_plus_1_posmax_zuletzt/Pegel_N_plus_1_posmax_zuletzt.
                 If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                    xx = ap
-                    yy = aq
+                    xx = Pos_N_plus_1_posmax_zuletzt
+                    yy = Pegel_N_plus_1_posmax_zuletzt
                     ' Setting Value raises this handler again with marker still 0 whenever the
                     ' value differs. That second pass writes the restored y back into the array
                     ' and rebuilds the curve. The array is not reverted anywhere else.
                     NumericUpDown5.Value = (yy * 100) / 255
                 Else
-                    ap = xx
-                    aq = yy
+                    Pos_N_plus_1_posmax_zuletzt = xx
+                    Pegel_N_plus_1_posmax_zuletzt = yy
                 End If
 
                 Grafik_aktualisieren = True
@@ -73,8 +76,8 @@ Partial Public Class Profilneu
 
                 ' marker is nonzero while values are refreshed from code. In that case only the
                 ' rollback point is updated and the array is not touched.
-                ap = NumericUpDown6.Value * 255 / 100
-                aq = NumericUpDown5.Value * 255 / 100
+                Pos_N_plus_1_posmax_zuletzt = NumericUpDown6.Value * 255 / 100
+                Pegel_N_plus_1_posmax_zuletzt = NumericUpDown5.Value * 255 / 100
 
 
             End If
@@ -88,8 +91,8 @@ Partial Public Class Profilneu
     Private Sub NumericUpDown12_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown12.ValueChanged
         If LORMETRO.PW_richtig And (Control.S_K_Option And 2) = 2 Then
 
-            ar = NumericUpDown12.Value * 255 / 100
-            NumericUpDown12.Value = (ar * 100) / 255
+            Pegel_N_plus_1_negmax_roh = NumericUpDown12.Value * 255 / 100
+            NumericUpDown12.Value = (Pegel_N_plus_1_negmax_roh * 100) / 255
 
             If NumericUpDown7.Value < NumericUpDown8.Value Then
                 If NumericUpDown12.Value < (1 / 2.55) Then
@@ -101,28 +104,28 @@ Partial Public Class Profilneu
 
 
                 xx = NumericUpDown6.Value * 255 / 100
-                ' The negative curve keeps y negated in yy and au, while the array stores the
-                ' positive byte. The restore path negates it back.
+                ' The negative curve keeps y negated in yy and Pegel_N_plus_1_negmax_zuletzt, while
+                ' the array stores the positive byte. The restore path negates it back.
                 yy = -NumericUpDown12.Value * 255 / 100
 
 
                 Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 1) = (Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + 1) And &HFF00) + NumericUpDown12.Value * 255 / 100
                 Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                 If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                    xx = at
-                    yy = au
+                    xx = Pos_N_plus_1_negmax_zuletzt
+                    yy = Pegel_N_plus_1_negmax_zuletzt
                     NumericUpDown12.Value = (-yy * 100) / 255
                 Else
-                    at = xx
-                    au = yy
+                    Pos_N_plus_1_negmax_zuletzt = xx
+                    Pegel_N_plus_1_negmax_zuletzt = yy
                 End If
 
                 Grafik_aktualisieren = True
 
             Else
 
-                at = NumericUpDown6.Value * 255 / 100
-                au = -NumericUpDown12.Value * 255 / 100
+                Pos_N_plus_1_negmax_zuletzt = NumericUpDown6.Value * 255 / 100
+                Pegel_N_plus_1_negmax_zuletzt = -NumericUpDown12.Value * 255 / 100
 
 
             End If
@@ -316,9 +319,10 @@ Partial Public Class Profilneu
                     Signalkurveneu.Profilpunktnegmax = NumericUpDown8.Value
                 End If
                 NumericUpDown7.Maximum = NumericUpDown8.Value
-                ' While marker is 1, the handlers of NumericUpDown5 and NumericUpDown12 only
-                ' record ap/aq or at/au. They do not write the refreshed display values back into
-                ' the arrays. marker must return to 0 afterwards.
+                ' While marker is 1, the handlers of NumericUpDown5 and NumericUpDown12 only record
+                ' Pos_N_plus_1_posmax_zuletzt/Pegel_N_plus_1_posmax_zuletzt or
+                ' Pos_N_plus_1_negmax_zuletzt/Pegel_N_plus_1_negmax_zuletzt. They do not write the
+                ' refreshed display values back into the arrays. marker must return to 0 afterwards.
                 marker = 1
 
                 If RadioButton1.Checked Then

@@ -4,9 +4,9 @@ Partial Public Class Profilneu
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Rückfallwerte (roh 0..255) der Strom-Eingaben der Minimalkurven, wie ad/ae bei
-    ''' NumericUpDown3: x und y des zuletzt angenommenen Punkts. av, ay, bb, be, bh, bk halten die
-    ''' frisch gerastete Eingabe.
+    ''' Rückfallwerte (roh 0..255) der Strom-Eingaben der Minimalkurven, wie
+    ''' Pos_N_posmax_zuletzt/Pegel_N_posmax_zuletzt bei NumericUpDown3: x und y des zuletzt
+    ''' angenommenen Punkts. av, ay, bb, be, bh, bk halten die frisch gerastete Eingabe.
     ''' </summary>
     Private av, aw, ax, ay, az, ba, bb, bc, bd, be, bf, bg, bh, bi, bj, bk, bl, bm As Short
 

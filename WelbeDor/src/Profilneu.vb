@@ -39,16 +39,16 @@ Partial Public Class Profilneu
 
     Dim Grafik_aktualisieren As Boolean
 
-    Dim m As Short
-    Dim n As Short
-    Dim q As Short
-    Dim at As Short
+    Dim Pos_N_roh As Short
+    Dim Pos_N_zuletzt As Short
+    Dim Pegel_N_posmax_zu_Pos_N As Short
+    Dim Pos_N_plus_1_negmax_zuletzt As Short
 
 #End Region
 
 #Region "Control Form und Grafik"
 
-    Private Sub Provilneu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Profilneu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Fewer screens than at the last start means the saved position may now be off-screen.
         If Screen.AllScreens.Length < My.Settings.profilneu_screen Then
@@ -344,8 +344,8 @@ Partial Public Class Profilneu
             ' Snap the percentage to one of 256 raw steps and write the snapped value back. For
             ' example, 50 % gives 50 * 255 / 100 = 127.5, CShort rounds that to 128, and 128 * 100
             ' / 255 shows as about 50.2 %.
-            m = CShort(NumericUpDown4.Value * 255 / 100)
-            NumericUpDown4.Value = m * 100 / 255
+            Pos_N_roh = CShort(NumericUpDown4.Value * 255 / 100)
+            NumericUpDown4.Value = Pos_N_roh * 100 / 255
             ' The neighbour checks below read index Value - 1, so point 0 can never be selected
             ' here.
             If NumericUpDown7.Value = 0 Then
@@ -356,27 +356,27 @@ Partial Public Class Profilneu
                     ' The high byte of each array entry holds the point's value. The point must
                     ' stay strictly between its neighbours' high bytes, so it is pushed to one
                     ' step above the previous point or one step below the next.
-                    If (Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= m Then
+                    If (Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8) + 1) * 100 / 255
-                    ElseIf (Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= m Then
+                    ElseIf (Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8) - 1) * 100 / 255
                     End If
                 ElseIf RadioButton2.Checked Then
-                    If (Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= m Then
+                    If (Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8) + 1) * 100 / 255
-                    ElseIf (Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= m Then
+                    ElseIf (Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8) - 1) * 100 / 255
                     End If
                 ElseIf RadioButton3.Checked Then
-                    If (Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= m Then
+                    If (Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8) + 1) * 100 / 255
-                    ElseIf (Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= m Then
+                    ElseIf (Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8) - 1) * 100 / 255
                     End If
                 ElseIf RadioButton4.Checked Then
-                    If (Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= m Then
+                    If (Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8 >= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value - 1)) And &HFF00) >> 8) + 1) * 100 / 255
-                    ElseIf (Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= m Then
+                    ElseIf (Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8 <= Pos_N_roh Then
                         NumericUpDown4.Value = (((Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value + 1)) And &HFF00) >> 8) - 1) * 100 / 255
                     End If
                 End If
@@ -386,36 +386,37 @@ Partial Public Class Profilneu
                     ' new value of 128 becomes &H14 + (128 << 8) = &H8014.
                     Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktposmax_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
-                    ' If the curves would now intersect, fall back to n, the last value that
-                    ' passed this check. n only moves forward when the check passes.
+                    ' If the curves would now intersect, fall back to Pos_N_zuletzt, the last value
+                    ' that passed this check. Pos_N_zuletzt only moves forward when the check
+                    ' passes.
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        NumericUpDown4.Value = n * 100 / 255
+                        NumericUpDown4.Value = Pos_N_zuletzt * 100 / 255
                     Else
-                        n = CShort(NumericUpDown4.Value * 255 / 100)
+                        Pos_N_zuletzt = CShort(NumericUpDown4.Value * 255 / 100)
                     End If
                 ElseIf RadioButton2.Checked Then
                     Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktposmin_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
-                        NumericUpDown4.Value = n * 100 / 255
+                        NumericUpDown4.Value = Pos_N_zuletzt * 100 / 255
                     Else
-                        n = CShort(NumericUpDown4.Value * 255 / 100)
+                        Pos_N_zuletzt = CShort(NumericUpDown4.Value * 255 / 100)
                     End If
                 ElseIf RadioButton3.Checked Then
                     Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktnegmin_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown4.Value = n * 100 / 255
+                        NumericUpDown4.Value = Pos_N_zuletzt * 100 / 255
                     Else
-                        n = CShort(NumericUpDown4.Value * 255 / 100)
+                        Pos_N_zuletzt = CShort(NumericUpDown4.Value * 255 / 100)
                     End If
                 ElseIf RadioButton4.Checked Then
                     Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value)) = CUShort((Signalkurveneu.Profilpunktnegmax_array(CInt(NumericUpDown7.Value)) And 255) + (CLng(NumericUpDown4.Value * 255 / 100) << 8))
                     Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                     If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
-                        NumericUpDown4.Value = n * 100 / 255
+                        NumericUpDown4.Value = Pos_N_zuletzt * 100 / 255
                     Else
-                        n = CShort(NumericUpDown4.Value * 255 / 100)
+                        Pos_N_zuletzt = CShort(NumericUpDown4.Value * 255 / 100)
                     End If
                 End If
 
@@ -427,8 +428,8 @@ Partial Public Class Profilneu
             Else
                 ' While a point is marked, only record the current values as the new fallbacks,
                 ' with no neighbour or intersection checks.
-                n = CShort(NumericUpDown4.Value * 255 / 100)
-                q = CShort(NumericUpDown3.Value * 255 / 100)
+                Pos_N_zuletzt = CShort(NumericUpDown4.Value * 255 / 100)
+                Pegel_N_posmax_zu_Pos_N = CShort(NumericUpDown3.Value * 255 / 100)
             End If
             Signalkurve_prüfen()
             Endpunkte_prüfen()
