@@ -6,9 +6,14 @@ Partial Public Class Profilneu
     ''' <summary>
     ''' Rückfallwerte (roh 0..255) der Strom-Eingaben der Minimalkurven, wie
     ''' Pos_N_posmax_zuletzt/Pegel_N_posmax_zuletzt bei NumericUpDown3: x und y des zuletzt
-    ''' angenommenen Punkts. av, ay, bb, be, bh, bk halten die frisch gerastete Eingabe.
+    ''' angenommenen Punkts. Die Felder auf _roh halten die frisch gerastete Eingabe.
     ''' </summary>
-    Private av, aw, ax, ay, az, ba, bb, bc, bd, be, bf, bg, bh, bi, bj, bk, bl, bm As Short
+    Private Pegel_N_posmin_roh, Pos_N_posmin_zuletzt, Pegel_N_posmin_zuletzt As Short
+    Private Pegel_N_minus_1_posmin_roh, Pos_N_minus_1_posmin_zuletzt, Pegel_N_minus_1_posmin_zuletzt As Short
+    Private Pegel_N_plus_1_posmin_roh, Pos_N_plus_1_posmin_zuletzt, Pegel_N_plus_1_posmin_zuletzt As Short
+    Private Pegel_N_negmin_roh, Pos_N_negmin_zuletzt, Pegel_N_negmin_zuletzt As Short
+    Private Pegel_N_minus_1_negmin_roh, Pos_N_minus_1_negmin_zuletzt, Pegel_N_minus_1_negmin_zuletzt As Short
+    Private Pegel_N_plus_1_negmin_roh, Pos_N_plus_1_negmin_zuletzt, Pegel_N_plus_1_negmin_zuletzt As Short
 
 #Region "Kurven"
 
@@ -327,27 +332,27 @@ Partial Public Class Profilneu
     End Sub
 
     Private Sub NumericUpDown16_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown16.ValueChanged
-        Strom_min_setzen(NumericUpDown16, av, NumericUpDown4, 0, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, aw, ax)
+        Strom_min_setzen(NumericUpDown16, Pegel_N_posmin_roh, NumericUpDown4, 0, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, Pos_N_posmin_zuletzt, Pegel_N_posmin_zuletzt)
     End Sub
 
     Private Sub NumericUpDown17_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown17.ValueChanged
-        Strom_min_setzen(NumericUpDown17, ay, NumericUpDown1, -1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, az, ba)
+        Strom_min_setzen(NumericUpDown17, Pegel_N_minus_1_posmin_roh, NumericUpDown1, -1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, Pos_N_minus_1_posmin_zuletzt, Pegel_N_minus_1_posmin_zuletzt)
     End Sub
 
     Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown15.ValueChanged
-        Strom_min_setzen(NumericUpDown15, bb, NumericUpDown6, 1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, bc, bd)
+        Strom_min_setzen(NumericUpDown15, Pegel_N_plus_1_posmin_roh, NumericUpDown6, 1, Signalkurveneu.Profilpunktposmin_array, Profilpos2_255, Profilpos_255, 1, Pos_N_plus_1_posmin_zuletzt, Pegel_N_plus_1_posmin_zuletzt)
     End Sub
 
     Private Sub NumericUpDown13_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown13.ValueChanged
-        Strom_min_setzen(NumericUpDown13, be, NumericUpDown4, 0, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bf, bg)
+        Strom_min_setzen(NumericUpDown13, Pegel_N_negmin_roh, NumericUpDown4, 0, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, Pos_N_negmin_zuletzt, Pegel_N_negmin_zuletzt)
     End Sub
 
     Private Sub NumericUpDown14_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown14.ValueChanged
-        Strom_min_setzen(NumericUpDown14, bh, NumericUpDown1, -1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bi, bj)
+        Strom_min_setzen(NumericUpDown14, Pegel_N_minus_1_negmin_roh, NumericUpDown1, -1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, Pos_N_minus_1_negmin_zuletzt, Pegel_N_minus_1_negmin_zuletzt)
     End Sub
 
     Private Sub NumericUpDown11_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown11.ValueChanged
-        Strom_min_setzen(NumericUpDown11, bk, NumericUpDown6, 1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, bl, bm)
+        Strom_min_setzen(NumericUpDown11, Pegel_N_plus_1_negmin_roh, NumericUpDown6, 1, Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255, Profilneg_255, -1, Pos_N_plus_1_negmin_zuletzt, Pegel_N_plus_1_negmin_zuletzt)
     End Sub
 
 #End Region
