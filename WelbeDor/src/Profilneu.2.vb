@@ -3,13 +3,8 @@ Partial Public Class Profilneu
 
     Private xx, yy As Short
     ''' <summary>
-    ''' Raw 0 to 255 values. Pos_N_plus_1_zuletzt, Pos_N_minus_1_zuletzt,
-    ''' Pos_N_posmax_zuletzt/Pegel_N_posmax_zuletzt, Pos_N_negmax_zuletzt/Pegel_N_negmax_zuletzt,
-    ''' Pos_N_minus_1_posmax_zuletzt/Pegel_N_minus_1_posmax_zuletzt and
-    ''' Pos_N_minus_1_negmax_zuletzt/Pegel_N_minus_1_negmax_zuletzt hold the last accepted values
-    ''' that a crossing edit reverts to. Pos_N_plus_1_roh, Pos_N_minus_1_roh, Pegel_N_posmax_roh,
-    ''' Pegel_N_negmax_roh, Pegel_N_minus_1_posmax_roh and Pegel_N_minus_1_negmax_roh hold the
-    ''' freshly snapped input.
+    ''' Raw 0 to 255 values. The fields ending in _zuletzt hold the last accepted values that a
+    ''' crossing edit reverts to, those ending in _roh the freshly snapped input.
     ''' </summary>
     Private Pos_N_plus_1_roh As Short
     Private Pos_N_plus_1_zuletzt As Short
