@@ -1,4 +1,0 @@
-Partial Class LORMETRO
-    Inherits System.Windows.Forms.Form
-
-End Class
