@@ -157,10 +157,11 @@ Partial Class Parameter_SLR
         Else
             NumericUpDown63.Value = Amps
         End If
-        ' Each current setting below is multiplied by Amps_alt / Amps. When the reference current
-        ' was capped, the settings are rescaled to the lower reference. Example: a raw value of 60
-        ' with the ratio 1.5 becomes 90 before clamping.
-        tmp = ((LORMETRO.RD_Data(158) + LORMETRO.RD_Data(159) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        ' Each current setting below is multiplied by Stromfaktor, Amps_alt / Amps (1 when Amps is
+        ' 0). When the reference current was capped, the settings are rescaled to the lower
+        ' reference. Example: a raw value of 60 with the ratio 1.5 becomes 90 before clamping.
+        Dim Stromfaktor As Double = If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(158) + LORMETRO.RD_Data(159) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown36.Maximum Then
             NumericUpDown36.Value = NumericUpDown36.Maximum
@@ -191,7 +192,7 @@ Partial Class Parameter_SLR
         End If
 
 
-        tmp = ((LORMETRO.RD_Data(18) + LORMETRO.RD_Data(19) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(18) + LORMETRO.RD_Data(19) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown49.Maximum Then
             NumericUpDown49.Value = NumericUpDown49.Maximum
@@ -205,7 +206,7 @@ Partial Class Parameter_SLR
         ' before NumericUpDown62 is clamped.
         NumericUpDown62.Maximum = CInt(NumericUpDown49.Value)	'Ilow max=Imid
 
-        tmp = ((LORMETRO.RD_Data(24) + LORMETRO.RD_Data(25) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(24) + LORMETRO.RD_Data(25) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown62.Maximum Then
             NumericUpDown62.Value = NumericUpDown62.Maximum
@@ -215,7 +216,7 @@ Partial Class Parameter_SLR
             NumericUpDown62.Value = tmp
         End If
         'IGEN
-        tmp = ((LORMETRO.RD_Data(40) + LORMETRO.RD_Data(41) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(40) + LORMETRO.RD_Data(41) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown38.Maximum Then
             NumericUpDown38.Value = NumericUpDown38.Maximum
@@ -232,7 +233,7 @@ Partial Class Parameter_SLR
             NumericUpDown38.Enabled = False
         End If
 
-        tmp = ((LORMETRO.RD_Data(160) + LORMETRO.RD_Data(161) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(160) + LORMETRO.RD_Data(161) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown37.Maximum Then
             NumericUpDown37.Value = NumericUpDown37.Maximum
@@ -242,7 +243,7 @@ Partial Class Parameter_SLR
             NumericUpDown37.Value = tmp
         End If
         'IBRK
-        tmp = ((LORMETRO.RD_Data(162) + LORMETRO.RD_Data(163) * &H100)) * If(Amps = 0, 1, Amps_alt / Amps)
+        tmp = ((LORMETRO.RD_Data(162) + LORMETRO.RD_Data(163) * &H100)) * Stromfaktor
 
         If (tmp) > NumericUpDown16.Maximum Then
             NumericUpDown16.Value = NumericUpDown16.Maximum
