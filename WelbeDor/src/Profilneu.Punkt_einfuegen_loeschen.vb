@@ -257,10 +257,7 @@ Partial Public Class Profilneu
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmax_array, Profilpos_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
                             Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + zähler) = tempi
-                            For rück = zähler - 1 To 1 Step -1
-                                Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value + rück - 1)
-                            Next
-                            Signalkurveneu.Profilpunktposmax_array(NumericUpDown7.Value) = erster
+                            Verschiebung_zurücknehmen(Signalkurveneu.Profilpunktposmax_array, zähler, erster)
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
@@ -271,10 +268,7 @@ Partial Public Class Profilneu
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktposmin_array, Profilpos2_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilpos2_255, Profilpos_255) Then
                             Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + zähler) = tempi
-                            For rück = zähler - 1 To 1 Step -1
-                                Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value + rück - 1)
-                            Next
-                            Signalkurveneu.Profilpunktposmin_array(NumericUpDown7.Value) = erster
+                            Verschiebung_zurücknehmen(Signalkurveneu.Profilpunktposmin_array, zähler, erster)
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
@@ -285,10 +279,7 @@ Partial Public Class Profilneu
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmin_array, Profilneg2_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                             Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + zähler) = tempi
-                            For rück = zähler - 1 To 1 Step -1
-                                Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value + rück - 1)
-                            Next
-                            Signalkurveneu.Profilpunktnegmin_array(NumericUpDown7.Value) = erster
+                            Verschiebung_zurücknehmen(Signalkurveneu.Profilpunktnegmin_array, zähler, erster)
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
@@ -299,10 +290,7 @@ Partial Public Class Profilneu
                         Erzeuge_Profilkurve_255(Signalkurveneu.Profilpunktnegmax_array, Profilneg_255)
                         If Vergleiche_Listen_Schnittpunkt(Profilneg2_255, Profilneg_255) Then
                             Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + zähler) = tempi
-                            For rück = zähler - 1 To 1 Step -1
-                                Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + rück) = Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value + rück - 1)
-                            Next
-                            Signalkurveneu.Profilpunktnegmax_array(NumericUpDown7.Value) = erster
+                            Verschiebung_zurücknehmen(Signalkurveneu.Profilpunktnegmax_array, zähler, erster)
                             MsgBox(My.Resources.Resource1.stromprofilschneidetsich2, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.MsgBoxSetForeground)
                             Exit Sub
                         End If
@@ -390,5 +378,16 @@ Partial Public Class Profilneu
             Endpunkte_prüfen()
 
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Undoes the shifts before step bis of a deletion: entries N + 1 to N + bis - 1 take back the
+    ''' value that now stands one to their left, and point N gets erster, its value before step 0.
+    ''' </summary>
+    Private Sub Verschiebung_zurücknehmen(ByVal Profil() As UInt16, ByVal bis As Integer, ByVal erster As UInt16)
+        For rück = bis - 1 To 1 Step -1
+            Profil(NumericUpDown7.Value + rück) = Profil(NumericUpDown7.Value + rück - 1)
+        Next
+        Profil(NumericUpDown7.Value) = erster
     End Sub
 End Class
