@@ -161,14 +161,14 @@ Public Class TraceTests
         Dim Daten() As String = Datenzeilen(Datei)
 
         Trace.Button3.PerformClick()
-        MyProject.Forms.Kommentar_Trace.TextBox1.Text = "Messung 7, Anlauf"
+        MyProject.Forms.Kommentar_Trace.TextBox1.Text = "Messung 7, Anlauf kälter"
         MyProject.Forms.Kommentar_Trace.OK.PerformClick()
 
-        Assert.EndsWith("""Messung 7, Anlauf""", Trace.myPane_TR.Title.Text)
-        Assert.Contains("-5, Messung 7, Anlauf", IO.File.ReadAllLines(Datei))
+        Assert.EndsWith("""Messung 7, Anlauf kälter""", Trace.myPane_TR.Title.Text)
+        Assert.Contains("-5, Messung 7, Anlauf kälter", IO.File.ReadAllLines(Datei))
         Assert.Equal(Daten, Datenzeilen(Datei))
         Öffnen(Datei)
-        Assert.Equal("Messung 7, Anlauf", Trace.Kommentar)
+        Assert.Equal("Messung 7, Anlauf kälter", Trace.Kommentar)
     End Sub
 
     ''' <summary>
@@ -201,6 +201,14 @@ Public Class TraceTests
         Öffnen(Datei)
         Assert.Equal("nachgetragen", Trace.Kommentar)
         Assert.Equal(Gelesen, Kurven())
+
+        ' A comment line before the -7 line gives way to the new one after it; no line is lost.
+        IO.File.WriteAllText(Datei, String.Join(vbCrLf, {Zeilen(0), "-5, alt", Zeilen(1), Zeilen(3), Zeilen(4), Zeilen(5), ""}))
+        Öffnen(Datei)
+        Trace.Button3.PerformClick()
+        MyProject.Forms.Kommentar_Trace.TextBox1.Text = "neu"
+        MyProject.Forms.Kommentar_Trace.OK.PerformClick()
+        Assert.Equal({Zeilen(0), Zeilen(1), "-5, neu", Zeilen(3), Zeilen(4), Zeilen(5)}, IO.File.ReadAllLines(Datei))
     End Sub
 
     <Fact>

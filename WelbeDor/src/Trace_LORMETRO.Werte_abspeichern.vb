@@ -265,7 +265,13 @@ Partial Public Class Trace_LORMETRO
             s_End2 = s_End1
         End If
 
-        If s_Start1 > 0 Then
+        ' A -5 line before the -7 line is left out there and written new right after the -7 line.
+        If s_Start2 < s_Start1 Then
+            trace.Write(s0, 0, s_Start2)
+            trace.Write(s0, s_End2, s_Start1 - s_End2)
+            s_Start2 = s_End1
+            s_End2 = s_End1
+        ElseIf s_Start1 > 0 Then
             trace.Write(s0, 0, s_Start1)
         End If
 
@@ -285,16 +291,14 @@ Partial Public Class Trace_LORMETRO
         b(Len(Text_Sp) - 2) = &HD
         b(Len(Text_Sp) - 1) = &HA
         trace.Write(b, 0, Len(Text_Sp))
-        ' Copies the bytes between the -7 line and the -5 line unchanged. The -7 line must come
-        ' before the -5 line; otherwise the count is negative and Write throws after the file has
-        ' already been truncated.
+        ' Copies the bytes between the -7 line and the -5 line unchanged.
         trace.Write(s0, s_End1, s_Start2 - s_End1)
 
         Text_Sp = "-5, " & Kommentar & "  "
         b = System.Text.Encoding.Default.GetBytes(Text_Sp)
-        b(Len(Text_Sp) - 2) = &HD
-        b(Len(Text_Sp) - 1) = &HA
-        trace.Write(b, 0, Len(Text_Sp))
+        b(b.Length - 2) = &HD
+        b(b.Length - 1) = &HA
+        trace.Write(b, 0, b.Length)
 
         'schreibe Rest des Files
         trace.Write(s0, s_End2, n - s_End2)
